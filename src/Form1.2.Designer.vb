@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Timer5 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents 携帯メールTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents 都道府県ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FAXTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents 備考TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents 宛名印刷HToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents 子供3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents 子供2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents 子供1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents 配偶者TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents 開くOToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 新規NToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 修正ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 最初ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 連続戻ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 戻るToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents 進むToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 連続進ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 最後ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 登録UToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 上書き保存SToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 削除DToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 元に戻すUToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 切り取りTToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents コピーCToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 貼り付けPToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents オーナー情報ToolStripButton1 As System.Windows.Forms.ToolStripButton
+End Class

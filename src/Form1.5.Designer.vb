@@ -1,0 +1,62 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents NumericUpDown30 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown29 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox16 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 画像ファイルを開くOToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 画像消去DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントの変更FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 郵便番号PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 郵便番号宛名QToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 郵便番号差出人RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 住所AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 住所宛名TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 住所差出人UToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 宛名NToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 差出人名MToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 表面添字RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 裏面文面SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォント色ZToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色IToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 裏面文面2JToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色IToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 裏面文面3GToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントZToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色IToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 裏面差出人郵便番号OToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 裏面差出人住所NToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色QToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 裏面差出人名QToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントZToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色IToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 裏面電話番号TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォントToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 縦書きVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 横書きHToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 色IToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents miniToolStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 表示設定WToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Timer7 As System.Windows.Forms.Timer
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+
+End Class
