@@ -466,18 +466,32 @@ Partial Public Class Form1
                         Me.Label166.Visible = False
                     End If
 
+                    ' 各ハンドラーは Handles で結ばれている。外してから結び直し、タブに入るたびに重ならないようにする。
+                    RemoveHandler Me.ListBox1.Click, AddressOf ListBox1_Click
                     AddHandler Me.ListBox1.Click, AddressOf ListBox1_Click
+                    RemoveHandler Me.ListBox1.KeyUp, AddressOf ListBox1_KeyUp
                     AddHandler Me.ListBox1.KeyUp, AddressOf ListBox1_KeyUp
+                    RemoveHandler Me.ListBox2.Click, AddressOf ListBox2_Click
                     AddHandler Me.ListBox2.Click, AddressOf ListBox2_Click
+                    RemoveHandler Me.ListBox2.KeyUp, AddressOf ListBox2_KeyUp
                     AddHandler Me.ListBox2.KeyUp, AddressOf ListBox2_KeyUp
+                    RemoveHandler Me.ListBox3.Click, AddressOf ListBox3_Click
                     AddHandler Me.ListBox3.Click, AddressOf ListBox3_Click
+                    RemoveHandler Me.ListBox3.KeyUp, AddressOf ListBox3_KeyUp
                     AddHandler Me.ListBox3.KeyUp, AddressOf ListBox3_KeyUp
+                    RemoveHandler Me.進むToolStripButton.Click, AddressOf 進むToolStripMenuItem_Click
                     AddHandler Me.進むToolStripButton.Click, AddressOf 進むToolStripMenuItem_Click
+                    RemoveHandler Me.戻るToolStripButton.Click, AddressOf 戻るToolStripMenuItem_Click
                     AddHandler Me.戻るToolStripButton.Click, AddressOf 戻るToolStripMenuItem_Click
+                    RemoveHandler Me.連続進ToolStripButton.Click, AddressOf 連続進ToolStripMenuItem_Click
                     AddHandler Me.連続進ToolStripButton.Click, AddressOf 連続進ToolStripMenuItem_Click
+                    RemoveHandler Me.連続戻ToolStripButton.Click, AddressOf 連続戻ToolStripMenuItem_Click
                     AddHandler Me.連続戻ToolStripButton.Click, AddressOf 連続戻ToolStripMenuItem_Click
+                    RemoveHandler Me.最初ToolStripButton.Click, AddressOf 最初ToolStripMenuItem_Click
                     AddHandler Me.最初ToolStripButton.Click, AddressOf 最初ToolStripMenuItem_Click
+                    RemoveHandler Me.最後ToolStripButton.Click, AddressOf 最後ToolStripMenuItem_Click
                     AddHandler Me.最後ToolStripButton.Click, AddressOf 最後ToolStripMenuItem_Click
+                    RemoveHandler Me.開くOToolStripButton.Click, AddressOf 開くToolStripMenuItem_Click
                     AddHandler Me.開くOToolStripButton.Click, AddressOf 開くToolStripMenuItem_Click
 
                     ' The six caption and font pairs are made visible for both branches after

@@ -42,6 +42,30 @@ Partial Public Class Form1
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 
     Const PBM_SETSTATE As UInt32 = &H410
+    <DllImport("user32.dll", CharSet:=CharSet.Auto)> _
+    Private Shared Function SendMessage(ByVal hWnd As HandleRef, ByVal msg As UInt32, ByVal wParam As Integer, ByVal lParam As IntPtr) As IntPtr
+    End Function
+
+    '設定2 の OK/キャンセル
+    Public Property ReturnDialog As Boolean
+    'リスト表示タブのスプリッター位置
+    Dim sp1sd2 As Integer = 200
+    'レイアウト各要素のフォント（表面: 宛名 fnt, fnt2, fnt3 / 差出人 fnt0, fnt1, fnt5 / 添字 fnt15、裏面: fnt6～fnt12, fnt16）
+    Friend fnt As New Font("ＭＳ 明朝", 16)
+    Friend fnt0 As New Font("ＭＳ 明朝", 9)
+    Friend fnt1 As New Font("ＭＳ 明朝", 9)
+    Friend fnt2 As New Font("ＭＳ 明朝", 14)
+    Friend fnt3 As New Font("ＭＳ 明朝", 24)
+    Friend fnt5 As New Font("ＭＳ 明朝", 11)
+    Friend fnt6 As New Font("ＭＳ 明朝", 9)
+    Friend fnt7 As New Font("ＭＳ 明朝", 14)
+    Friend fnt8 As New Font("ＭＳ 明朝", 12)
+    Friend fnt9 As New Font("ＭＳ 明朝", 12)
+    Friend fnt10 As New Font("ＭＳ 明朝", 11)
+    Friend fnt11 As New Font("ＭＳ 明朝", 9)
+    Friend fnt12 As New Font("ＭＳ 明朝", 9)
+    Friend fnt15 As New Font("ＭＳ 明朝", 12)
+    Friend fnt16 As New Font("ＭＳ 明朝", 9)
 
 
     ''' <summary>
