@@ -62,4 +62,29 @@ Public Module 画面操作
             Next
         Next
     End Function
+    ''' <summary>
+    ''' テスト用の住所録ファイルを一時フォルダに書き、そのパスを返す。名前ごとに 1 件（住所は東京都千代田区）。
+    ''' </summary>
+    Public Function 住所録ファイル(ByVal ParamArray 名前() As String) As String
+        Dim ds As New DataSet("住所録")
+        Dim t As DataTable = ds.Tables.Add("住所")
+        For Each n As String In 住所録.Form1.項目名
+            t.Columns.Add(n)
+        Next
+        For i As Integer = 0 To 名前.Length - 1
+            Dim r As DataRow = t.NewRow()
+            r("名前") = 名前(i) : r("カナ") = 名前(i) & "カナ" : r("分類") = "友人"
+            r("郵便番号1") = "100" : r("郵便番号2") = "000" & (i + 1) : r("都道府県") = "東京都"
+            r("市町村") = "千代田区千代田" & (i + 1) & "-1" : r("電話番号") = "03-0000-000" & i
+            t.Rows.Add(r)
+        Next
+        Dim p As String = Path.Combine(Path.GetTempPath(), "住所録テスト" & Guid.NewGuid.ToString("N") & ".xml")
+        ds.WriteXml(p, XmlWriteMode.WriteSchema)
+        Return p
+    End Function
+
+    ''' <summary>開いたモーダル画面（メッセージなど）を 結果 で閉じる。</summary>
+    Public Sub 答える(ByVal f As Form, ByVal 結果 As DialogResult)
+        f.DialogResult = 結果
+    End Sub
 End Module

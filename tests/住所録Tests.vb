@@ -1,0 +1,77 @@
+Imports System.IO
+
+Public Class 住所録Tests
+
+    <Fact>
+    Public Sub 開いて最後まで進み戻る()
+        Dim f = 新しいForm1()
+        f.開く(住所録ファイル("一郎", "二郎", "三郎"))
+        Assert.Equal("一郎", f.名前TextBox.Text)
+        Assert.Equal("1 / 3", f.ToolStripTextBox1.Text)
+        Assert.Equal(New Object() {"一郎カナ", "二郎カナ", "三郎カナ"}, f.ListBox2.Items.Cast(Of Object).ToArray())
+        Assert.True(f.ListBox1.Enabled)
+        Assert.True(f.TabControl1.Enabled)
+        f.最後ToolStripButton.PerformClick()
+        Assert.Equal("三郎", f.名前TextBox.Text)
+        Assert.Equal(2, f.ListBox3.SelectedIndex)
+        f.戻るToolStripButton.PerformClick()
+        Assert.Equal("二郎", f.名前TextBox.Text)
+        '10 件先・前は端で止まる
+        f.連続進ToolStripButton.PerformClick()
+        Assert.Equal("3 / 3", f.ToolStripTextBox1.Text)
+        f.連続戻ToolStripButton.PerformClick()
+        Assert.Equal("一郎", f.名前TextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 新規に登録し修正と削除をして保存し直す()
+        Dim f = 新しいForm1()
+        f.新規NToolStripButton.PerformClick()
+        Assert.Equal("", f.名前TextBox.Text)
+        Assert.True(f.Button1.Enabled)
+        f.名前TextBox.Text = "花子"
+        f.Button1.PerformClick()
+        Assert.Equal("1 / 1", f.ToolStripTextBox1.Text)
+        Assert.False(f.Button1.Enabled)
+        '追加してキャンセルすると元の件に戻る
+        f.追加ToolStripButton.PerformClick()
+        f.名前TextBox.Text = "取消"
+        f.Button2.PerformClick()
+        Assert.Equal("花子", f.名前TextBox.Text)
+        f.追加ToolStripButton.PerformClick()
+        f.名前TextBox.Text = "太郎"
+        f.登録UToolStripButton.PerformClick()
+        Assert.Equal("2 / 2", f.ToolStripTextBox1.Text)
+        f.名前TextBox.Text = "太郎2"
+        f.修正ToolStripButton.PerformClick()
+        Assert.Equal("太郎2", f.ListBox1.Items(1))
+        f.最初ToolStripButton.PerformClick()
+        Dim 表題 = 応答しながら(Sub() f.削除DToolStripButton.PerformClick(), Sub(d) 答える(d, DialogResult.Yes))
+        Assert.Equal({"削除"}, 表題)
+        Assert.Equal("太郎2", f.名前TextBox.Text)
+        Assert.Equal("1 / 1", f.ToolStripTextBox1.Text)
+
+        Dim p As String = Path.Combine(Path.GetTempPath(), "住所録保存テスト.xml")
+        f.SaveFileDialog1.FileName = p
+        応答しながら(Sub() f.上書き保存SToolStripButton.PerformClick(), Sub(d) 答える(d, DialogResult.OK))
+        Dim g = 新しいForm1()
+        g.開く(p)
+        Assert.Equal("太郎2", g.名前TextBox.Text)
+        Assert.Equal("1 / 1", g.ToolStripTextBox1.Text)
+        '最後の 1 件を消すと空の状態
+        応答しながら(Sub() g.削除DToolStripMenuItem1.PerformClick(), Sub(d) 答える(d, DialogResult.Yes))
+        Assert.False(g.TabControl1.Enabled)
+        Assert.Equal("", g.名前TextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 住所録でないファイルは空の状態のまま知らせる()
+        Dim f = 新しいForm1()
+        Dim p As String = Path.GetTempFileName()
+        File.WriteAllText(p, "<メモ><行>住所録ではない</行></メモ>")
+        Dim 表題 = 応答しながら(Sub() f.開く(p), Sub(d) 答える(d, DialogResult.OK))
+        Assert.Equal({"開く"}, 表題)
+        Assert.False(f.TabControl1.Enabled)
+        Assert.True(f.新規NToolStripButton.Enabled)
+    End Sub
+End Class
