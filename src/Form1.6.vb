@@ -67,13 +67,17 @@ Partial Public Class Form1
         Next
     End Sub
 
-    '1 件もないときは空の状態に戻す
-    Private Sub 空の状態()
+    Private Sub 欄を空に()
         表示中 = True
         For Each c As Control In 欄()
             c.Text = ""
         Next
         表示中 = False
+    End Sub
+
+    '1 件もないときは空の状態に戻す
+    Private Sub 空の状態()
+        欄を空に()
         Me.ToolStripTextBox1.Text = ""
         Setting2.SetDefault()
     End Sub
@@ -179,15 +183,13 @@ Partial Public Class Form1
 
     Private Sub 追加_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 追加ToolStripMenuItem.Click, 追加ToolStripButton.Click, 追加AToolStripMenuItem1.Click
         '空の欄に 1 件を入力して登録を待つ
-        表示中 = True
-        For Each c As Control In 欄()
-            c.Text = ""
-        Next
-        表示中 = False
+        欄を空に()
         For Each c As Control In New Control() {配偶者TextBox, Label21, 子供1TextBox, Label27, 子供2TextBox, 子供3TextBox}
             c.Visible = True
         Next
         追加中 = True
+        '空の状態では欄のあるタブも使えないので、入力できるようにする
+        Me.TabControl1.Enabled = True
         Me.Button1.Enabled = True
         Me.Button2.Enabled = True
         Me.名前TextBox.Focus()

@@ -24,7 +24,7 @@ Public Class 住所録Tests
     End Sub
 
     <Fact>
-    Public Sub 新規に登録し修正と削除をして保存し直す()
+    Public Sub 新規に登録しキャンセルと最後の削除で戻る()
         Dim f = 新しいForm1()
         f.新規NToolStripButton.PerformClick()
         Assert.Equal("", f.名前TextBox.Text)
@@ -38,30 +38,36 @@ Public Class 住所録Tests
         f.名前TextBox.Text = "取消"
         f.Button2.PerformClick()
         Assert.Equal("花子", f.名前TextBox.Text)
-        f.追加ToolStripButton.PerformClick()
+        Assert.Equal(1, f.ListBox1.Items.Count)
+        '最後の 1 件を消すと空の状態
+        Dim 表題 = 応答しながら(Sub() f.削除DToolStripMenuItem1.PerformClick(), Sub(d) 答える(d, DialogResult.Yes))
+        Assert.Equal({"削除"}, 表題)
+        Assert.False(f.TabControl1.Enabled)
+        Assert.Equal("", f.名前TextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 追加し修正と削除をして保存し開き直す()
+        Dim p As String = 住所録ファイル("一郎", "二郎")
+        Dim f = 新しいForm1()
+        f.開く(p)
+        f.追加AToolStripMenuItem1.PerformClick()
         f.名前TextBox.Text = "太郎"
         f.登録UToolStripButton.PerformClick()
-        Assert.Equal("2 / 2", f.ToolStripTextBox1.Text)
+        Assert.Equal("3 / 3", f.ToolStripTextBox1.Text)
         f.名前TextBox.Text = "太郎2"
         f.修正ToolStripButton.PerformClick()
-        Assert.Equal("太郎2", f.ListBox1.Items(1))
+        Assert.Equal("太郎2", f.ListBox1.Items(2))
         f.最初ToolStripButton.PerformClick()
-        Dim 表題 = 応答しながら(Sub() f.削除DToolStripButton.PerformClick(), Sub(d) 答える(d, DialogResult.Yes))
-        Assert.Equal({"削除"}, 表題)
-        Assert.Equal("太郎2", f.名前TextBox.Text)
-        Assert.Equal("1 / 1", f.ToolStripTextBox1.Text)
+        応答しながら(Sub() f.削除DToolStripButton.PerformClick(), Sub(d) 答える(d, DialogResult.Yes))
+        Assert.Equal("二郎", f.名前TextBox.Text)
+        Assert.Equal("1 / 2", f.ToolStripTextBox1.Text)
+        f.上書き保存SToolStripButton.PerformClick()
 
-        Dim p As String = Path.Combine(Path.GetTempPath(), "住所録保存テスト.xml")
-        f.SaveFileDialog1.FileName = p
-        応答しながら(Sub() f.上書き保存SToolStripButton.PerformClick(), Sub(d) 答える(d, DialogResult.OK))
         Dim g = 新しいForm1()
         g.開く(p)
-        Assert.Equal("太郎2", g.名前TextBox.Text)
-        Assert.Equal("1 / 1", g.ToolStripTextBox1.Text)
-        '最後の 1 件を消すと空の状態
-        応答しながら(Sub() g.削除DToolStripMenuItem1.PerformClick(), Sub(d) 答える(d, DialogResult.Yes))
-        Assert.False(g.TabControl1.Enabled)
-        Assert.Equal("", g.名前TextBox.Text)
+        Assert.Equal(New Object() {"二郎", "太郎2"}, g.ListBox1.Items.Cast(Of Object).ToArray())
+        Assert.Equal("東京都", g.都道府県ComboBox.Text)
     End Sub
 
     <Fact>

@@ -26,37 +26,33 @@ Public Class 欄Tests
         f.切り取りTToolStripButton.PerformClick()
         Assert.Equal("", f.市町村TextBox.Text)
         Assert.True(f.元に戻すUToolStripButton.Enabled)
-        f.コピーCToolStripMenuItem.PerformClick()
-        f.貼り付けPToolStripButton.PerformClick()
-        Assert.Equal("千代田区千代田1-1", f.市町村TextBox.Text)
-        f.市町村TextBox.SelectAll()
-        f.コピーCToolStripButton.PerformClick()
-        f.市町村TextBox.Text = ""
         f.元に戻すToolStripMenuItem1.PerformClick()
         Assert.Equal("千代田区千代田1-1", f.市町村TextBox.Text)
+        f.市町村TextBox.SelectAll()
+        f.コピーCToolStripMenuItem.PerformClick()
+        f.市町村TextBox.Select(f.市町村TextBox.TextLength, 0)
+        f.貼り付けPToolStripButton.PerformClick()
+        Assert.Equal("千代田区千代田1-1千代田区千代田1-1", f.市町村TextBox.Text)
     End Sub
+
+    Private Shared Function 検索(ByVal f As 住所録.Form1, ByVal 語 As String) As List(Of String)
+        Return 応答しながら(Sub() f.検索Button.PerformClick(),
+                         Sub(d)
+                             Dim tb = d.Controls.OfType(Of TextBox).FirstOrDefault()
+                             If tb IsNot Nothing Then tb.Text = 語 : ボタンで閉じる(d, "OK") Else 答える(d, DialogResult.OK)
+                         End Sub)
+    End Function
 
     <Fact>
     Public Sub 検索は次の件から探し見つからなければ知らせる()
         Dim f = 新しいForm1()
         f.開く(住所録ファイル("一郎", "二郎", "三郎"))
-        Dim 入力 = Sub(語 As String) 応答しながら(Sub() f.検索Button.PerformClick(),
-                                          Sub(d)
-                                              If d.Text = "検索" AndAlso Not String.IsNullOrEmpty(語) Then
-                                                  d.Controls.OfType(Of TextBox).First().Text = 語 : 語 = ""
-                                                  ボタンで閉じる(d, "OK")
-                                              Else
-                                                  答える(d, DialogResult.OK)
-                                              End If
-                                          End Sub)
-        入力("三郎カ")
+        Assert.Equal({"検索"}, 検索(f, "三郎カ"))
         Assert.Equal("三郎", f.名前TextBox.Text)
         '最後から最初へ回る
-        入力("郎")
+        検索(f, "郎")
         Assert.Equal("一郎", f.名前TextBox.Text)
-        Dim 表題 = 応答しながら(Sub() f.検索Button.PerformClick(),
-                             Sub(d) If d.Text = "検索" AndAlso d.Controls.OfType(Of TextBox).Any() Then d.Controls.OfType(Of TextBox).First().Text = "花子" : ボタンで閉じる(d, "OK") Else 答える(d, DialogResult.OK))
-        Assert.Equal(2, 表題.Count)
+        Assert.Equal({"検索", "検索"}, 検索(f, "花子"))
         Assert.Equal("一郎", f.名前TextBox.Text)
     End Sub
 
