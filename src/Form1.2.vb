@@ -327,6 +327,8 @@ Partial Public Class Form1
                     Me.NumericUpDown37.Value = 1
 
                     Me.宛名通信面印刷BToolStripMenuItem.Enabled = True
+                    Me.宛名印刷ToolStripButton.Enabled = True
+                    Me.宛名印刷HToolStripMenuItem1.Enabled = True
 
                     ' TabControl2 page 2 is the back layout. Switching TabControl1 does not raise
                     ' TabControl2's events, so this branch must leave menus, labels and containers

@@ -411,7 +411,7 @@ Partial Class Form1
         Me.Label133 = New Label With {.Location = New Point(8, 23), .Size = New Size(44, 16), .Text = "改行 1"}
         Me.TextBox3 = New TextBox With {.Location = New Point(54, 20), .Width = 60}
         Me.Label40 = New Label With {.Location = New Point(122, 23), .Size = New Size(46, 16), .Text = "字下げ"}
-        Me.NumericUpDown23 = New NumericUpDown With {.Location = New Point(170, 20), .Width = 50, .Minimum = -30, .Maximum = 30}
+        Me.NumericUpDown23 = New NumericUpDown With {.Location = New Point(170, 20), .Width = 50, .Minimum = -30, .Maximum = 0}
         Me.Label41 = New Label With {.Location = New Point(8, 49), .Size = New Size(44, 16), .Text = "改行 2"}
         Me.TextBox4 = New TextBox With {.Location = New Point(54, 46), .Width = 60}
         Me.Label42 = New Label With {.Location = New Point(122, 49), .Size = New Size(46, 16), .Text = "字下げ"}

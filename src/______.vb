@@ -315,7 +315,7 @@ Public Class 簡易宛名印刷
             ' Nothing is printed here directly; the page goes to the printer only from the preview
             ' window's print button, with the printer chosen in PrintDialog1.
             PrintPreviewDialog1.Size = New System.Drawing.Size(500, 400)
-            PrintPreviewDialog1.ShowDialog()
+            Form1.プレビュー(PrintPreviewDialog1)
         End If
 
     End Sub
