@@ -93,11 +93,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' 表示中の 1 件の宛名面を mm 単位で描く（用紙の左上が 0, 0。PageUnit = Millimeter と PageScale は呼ぶ側が決める）。
-    ''' 宛名は RadioButton11 で縦書き、RadioButton12 で横書き。差出人は CheckBox6 のとき描き、CheckBox11 なら縦書き。
+    ''' 宛名は RadioButton1 で縦書き、RadioButton2 で横書き（住所の数字は RadioButton11 で漢数字、RadioButton12 でそのまま）。
+    ''' 差出人は CheckBox6 のとき描き、CheckBox11 なら縦書き。
     ''' </summary>
     Friend Sub 宛名面描画(ByVal g As Graphics)
         Dim st As Drawing2D.GraphicsState = mm座標(g)
-        Dim 縦 As Boolean = Me.RadioButton11.Checked
+        Dim 縦 As Boolean = Me.RadioButton1.Checked
 
         '宛名の郵便番号
         郵便番号描画(g, Me.郵便番号1TextBox.Text, Me.郵便番号2TextBox.Text, fnt, NumericUpDown1.Value, NumericUpDown2.Value, 宛名枠X, 宛名枠W, 宛名枠H)
@@ -105,6 +106,11 @@ Partial Public Class Form1
         '住所・名前は 簡易宛名印刷 と同じ規則で改行する
         Dim 住所 As String = Replace(Me.市町村TextBox.Text.Replace(" ", ""), TextBox1.Text, TextBox1.Text & ControlChars.NewLine & Space(NumericUpDown7.Value * -1))
         住所 = Replace(住所, TextBox2.Text, TextBox2.Text & ControlChars.NewLine & Space(NumericUpDown8.Value * -1 + 30))
+        If Me.RadioButton11.Checked Then
+            For i As Integer = 0 To 9
+                住所 = 住所.Replace(CStr(i), "〇一二三四五六七八九"(i)).Replace(ChrW(&HFF10 + i), "〇一二三四五六七八九"(i))
+            Next
+        End If
         文字描画(g, Me.都道府県ComboBox.Text & 住所, fnt2, NumericUpDown3.Value, NumericUpDown4.Value, 縦)
         Dim 名前 As String = Replace(Me.名前TextBox.Text, TextBox8.Text, TextBox8.Text & ControlChars.NewLine & Space(NumericUpDown42.Value * -1))
         文字描画(g, 名前, fnt3, NumericUpDown5.Value, NumericUpDown6.Value, 縦)

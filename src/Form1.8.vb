@@ -35,7 +35,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' 電話番号が横書き（RadioButton2）のとき。横書きでも位置の範囲は同じ用紙の中。
+    ''' 横書き（RadioButton2）のとき。横書きでも位置の範囲は同じ用紙の中。
     ''' </summary>
     Friend Sub H_point()
         V_point2()
@@ -73,9 +73,9 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' 通信面を mm 単位で描く（用紙の左上が 0, 0。PageUnit と PageScale は呼ぶ側が決める）。
-    ''' 画像（CheckBox16）、枠（CheckBox14）、文面 1～3（RadioButton7 で縦書き、文面 1 は RadioButton3～5 でそろえる）、
+    ''' 画像（CheckBox16）、枠（CheckBox14）、文面 1～3（RadioButton1 で縦書き、RadioButton2 で横書き。文面 1 は RadioButton3～5 でそろえる）、
     ''' 差出人（CheckBox6。宛名面と同じく名前はオーナー情報、郵便番号と住所は CheckBox12 のとき Label104 の行、CheckBox11 で縦書き）
-    ''' と電話番号（オーナー情報のメモ。RadioButton1 縦書き fnt12、RadioButton2 横書き fnt16）。
+    ''' と電話番号（オーナー情報のメモ。縦書きV・RadioButton7 で fnt12、横書きH・RadioButton6 で fnt16）。
     ''' </summary>
     Friend Sub 通信面描画(ByVal g As Graphics)
         Dim s As SizeF = 用紙サイズ()
@@ -90,7 +90,7 @@ Partial Public Class Form1
         End If
         If CheckBox14.Checked Then g.DrawRectangle(New Pen(Color.Black, 0.3F), 3, 3, s.Width - 6, s.Height - 6)
 
-        Dim 縦 As Boolean = RadioButton7.Checked
+        Dim 縦 As Boolean = RadioButton1.Checked
         Dim 揃え As StringAlignment = If(RadioButton4.Checked, StringAlignment.Center, If(RadioButton5.Checked, StringAlignment.Far, StringAlignment.Near))
         裏面文字(g, TextBox5.Text, fnt7, 文面1色, NumericUpDown25.Value, NumericUpDown26.Value, 縦, 揃え)
         裏面文字(g, TextBox6.Text, fnt8, 文面2色, NumericUpDown27.Value, NumericUpDown28.Value, 縦)
@@ -109,7 +109,7 @@ Partial Public Class Form1
             裏面文字(g, Label104.Text.Substring(m.Length), fnt11, 差出人住所色, NumericUpDown33.Value, NumericUpDown34.Value, 縦2)
         End If
         裏面文字(g, o(0), fnt10, 差出人名色, NumericUpDown35.Value, NumericUpDown36.Value, 縦2)
-        裏面文字(g, o(4), If(RadioButton2.Checked, fnt16, fnt12), 電話色, NumericUpDown40.Value, NumericUpDown41.Value, Not RadioButton2.Checked)
+        裏面文字(g, o(4), If(RadioButton6.Checked, fnt16, fnt12), 電話色, NumericUpDown40.Value, NumericUpDown41.Value, RadioButton7.Checked)
     End Sub
 
     ''' <summary>
@@ -235,7 +235,7 @@ Partial Public Class Form1
             フォント選択(fnt11, Label163)
         ElseIf sender Is フォントZToolStripMenuItem2 Then
             フォント選択(fnt10, Label164)
-        ElseIf RadioButton2.Checked Then
+        ElseIf RadioButton6.Checked Then
             フォント選択(fnt16, Label166)
         Else
             フォント選択(fnt12, Label165)
@@ -282,19 +282,19 @@ Partial Public Class Form1
         Next
     End Sub
 
-    '電話番号の向き: メニューで選ぶと RadioButton1（縦書き）・RadioButton2（横書き）が替わる
+    '電話番号の向き: メニューで選ぶと RadioButton7（縦書き）・RadioButton6（横書き）が替わる
     Private Sub 電話縦横_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 縦書きVToolStripMenuItem.Click, 横書きHToolStripMenuItem.Click
         If sender Is 横書きHToolStripMenuItem Then
-            RadioButton2.Checked = True
+            RadioButton6.Checked = True
         Else
-            RadioButton1.Checked = True
+            RadioButton7.Checked = True
         End If
     End Sub
 
-    'RadioButton1・2 の向きをメニューの印に写す（描き直しは NumericUpDown25_Click）
-    Private Sub 電話の向き() Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged
-        縦書きVToolStripMenuItem.Checked = RadioButton1.Checked
-        横書きHToolStripMenuItem.Checked = RadioButton2.Checked
+    'RadioButton7・6 の向きをメニューの印に写す（描き直しは 裏面再描画）
+    Private Sub 電話の向き() Handles RadioButton6.CheckedChanged, RadioButton7.CheckedChanged
+        縦書きVToolStripMenuItem.Checked = RadioButton7.Checked
+        横書きHToolStripMenuItem.Checked = RadioButton6.Checked
     End Sub
 #End Region
 

@@ -322,8 +322,8 @@ Partial Class Form1
         Me.TabPage3 = New TabPage With {.Text = "宛名"}
         Me.TabPage4 = New TabPage With {.Text = "差出人"}
         Me.TabPage5 = New TabPage With {.Text = "裏面"}
-        Me.GroupBox20 = New GroupBox With {.Location = New Point(571, 460), .Size = New Size(418, 56), .Text = "インフォメーション : 位置は用紙の左上からの mm です"}
-        Me.TextBox10 = New TextBox With {.Location = New Point(6, 16), .Size = New Size(406, 34), .Multiline = True, .ReadOnly = True}
+        Me.GroupBox20 = New GroupBox With {.Location = New Point(779, 460), .Size = New Size(210, 56), .Text = "インフォメーション : 位置は用紙の左上からの mm です"}
+        Me.TextBox10 = New TextBox With {.Location = New Point(6, 16), .Size = New Size(198, 34), .Multiline = True, .ReadOnly = True}
         Me.CheckBox13 = New CheckBox With {.Location = New Point(575, 520), .Size = New Size(100, 20), .Text = "プレビュー"}
         Me.CheckBox15 = New CheckBox With {.Location = New Point(680, 520), .Size = New Size(90, 20), .Text = "連続印刷"}
         Me.Label12 = New Label With {.Location = New Point(772, 523), .Size = New Size(210, 16), .Text = "（表示中のリストを順に印刷）"}
@@ -344,8 +344,8 @@ Partial Class Form1
         Me.TextBox2 = New TextBox With {.Location = New Point(226, 48), .Width = 56}
         Me.Label36 = New Label With {.Location = New Point(288, 51), .Size = New Size(46, 16), .Text = "字下げ"}
         Me.NumericUpDown8 = New NumericUpDown With {.Location = New Point(336, 48), .Width = 48, .Minimum = -30, .Maximum = 30}
-        Me.RadioButton11 = New RadioButton With {.Location = New Point(8, 76), .Size = New Size(80, 20), .Text = "縦書き", .Checked = True}
-        Me.RadioButton12 = New RadioButton With {.Location = New Point(92, 76), .Size = New Size(80, 20), .Text = "横書き"}
+        Me.RadioButton11 = New RadioButton With {.Location = New Point(8, 76), .Size = New Size(80, 20), .Text = "漢数字", .Checked = True}
+        Me.RadioButton12 = New RadioButton With {.Location = New Point(92, 76), .Size = New Size(80, 20), .Text = "算用数字"}
         Me.CheckBox1 = New CheckBox With {.Location = New Point(180, 76), .Size = New Size(210, 20), .Text = "郵便番号枠に合わせる"}
         Me.GroupBox22 = New GroupBox With {.Location = New Point(3, 110), .Size = New Size(404, 76), .Text = "宛名 名前 X・Y (mm) / 敬称"}
         Me.NumericUpDown5 = New NumericUpDown With {.Location = New Point(8, 20), .Width = 56, .Maximum = 235}
@@ -439,9 +439,9 @@ Partial Class Form1
         Me.NumericUpDown29 = New NumericUpDown With {.Location = New Point(22, 60), .Width = 60, .Maximum = 235}
         Me.Label116 = New Label With {.Location = New Point(90, 63), .Size = New Size(14, 16), .Text = "Y"}
         Me.NumericUpDown30 = New NumericUpDown With {.Location = New Point(106, 60), .Width = 60, .Maximum = 235}
-        Me.GroupBox24 = New GroupBox With {.Location = New Point(3, 300), .Size = New Size(200, 44), .Text = "文面の向き"}
-        Me.RadioButton6 = New RadioButton With {.Location = New Point(8, 18), .Size = New Size(80, 20), .Text = "横書き", .Checked = True}
-        Me.RadioButton7 = New RadioButton With {.Location = New Point(100, 18), .Size = New Size(80, 20), .Text = "縦書き"}
+        Me.GroupBox24 = New GroupBox With {.Location = New Point(3, 300), .Size = New Size(200, 44), .Text = "電話番号の向き"}
+        Me.RadioButton6 = New RadioButton With {.Location = New Point(8, 18), .Size = New Size(80, 20), .Text = "横書き"}
+        Me.RadioButton7 = New RadioButton With {.Location = New Point(100, 18), .Size = New Size(80, 20), .Text = "縦書き", .Checked = True}
         Me.GroupBox19 = New GroupBox With {.Location = New Point(3, 347), .Size = New Size(200, 44), .Text = "印刷枚数"}
         Me.Label123 = New Label With {.Location = New Point(8, 21), .Size = New Size(40, 16), .Text = "枚数"}
         Me.NumericUpDown37 = New NumericUpDown With {.Location = New Point(50, 18), .Width = 60, .Minimum = 1, .Maximum = 99}
@@ -464,9 +464,9 @@ Partial Class Form1
         Me.Label129 = New Label With {.Location = New Point(6, 130), .Size = New Size(188, 16), .Text = "※ 位置は用紙の左上から"}
         Me.Label126 = New Label With {.Location = New Point(6, 148), .Size = New Size(90, 16)}
         Me.Label127 = New Label With {.Location = New Point(100, 148), .Size = New Size(94, 16)}
-        Me.GroupBox13 = New GroupBox With {.Location = New Point(207, 174), .Size = New Size(200, 44), .Text = "電話番号の向き"}
-        Me.RadioButton1 = New RadioButton With {.Location = New Point(8, 18), .Size = New Size(80, 20), .Text = "縦書き", .Checked = True}
-        Me.RadioButton2 = New RadioButton With {.Location = New Point(100, 18), .Size = New Size(80, 20), .Text = "横書き"}
+        Me.GroupBox13 = New GroupBox With {.Location = New Point(571, 460), .Size = New Size(204, 56), .Text = "縦書き・横書き（表面・裏面）"}
+        Me.RadioButton1 = New RadioButton With {.Location = New Point(8, 24), .Size = New Size(80, 20), .Text = "縦書き", .Checked = True}
+        Me.RadioButton2 = New RadioButton With {.Location = New Point(100, 24), .Size = New Size(80, 20), .Text = "横書き"}
         Me.GroupBox18 = New GroupBox With {.Location = New Point(207, 221), .Size = New Size(200, 176), .Text = "画像"}
         Me.Button12 = New Button With {.Location = New Point(6, 16), .Size = New Size(60, 23), .Text = "開く"}
         Me.Button14 = New Button With {.Location = New Point(70, 16), .Size = New Size(60, 23), .Text = "消去"}
@@ -711,7 +711,7 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.AddRange(New Control() {Me.ListBox2, Me.ListBox3})
         Me.TabPage2.Controls.AddRange(New Control() {Me.SplitContainer2, Me.Button18, Me.Label135, Me.ComboBox6, Me.Panel6, Me.Panel4, Me.Label101,
             Me.Label159, Me.Label102, Me.Label160, Me.Label103, Me.Label161, Me.Label105, Me.Label162, Me.Label106, Me.Label163, Me.Label107,
-            Me.Label164, Me.Label128, Me.Label165, Me.Label131, Me.Label166, Me.TabControl2, Me.GroupBox20, Me.CheckBox13, Me.CheckBox15, Me.Label12,
+            Me.Label164, Me.Label128, Me.Label165, Me.Label131, Me.Label166, Me.TabControl2, Me.GroupBox13, Me.GroupBox20, Me.CheckBox13, Me.CheckBox15, Me.Label12,
             Me.CheckBox6, Me.CheckBox14, Me.CheckBox16, Me.Label168, Me.Label169, Me.MenuStrip2})
         Me.SplitContainer2.Panel1.Controls.AddRange(New Control() {Me.tvFolders})
         Me.SplitContainer2.Panel2.Controls.AddRange(New Control() {Me.lvFolder})
@@ -719,7 +719,7 @@ Partial Class Form1
             Me.NumericUpDown43, Me.NumericUpDown44, Me.GroupBox21})
         Me.TabPage4.Controls.AddRange(New Control() {Me.GroupBox7, Me.GroupBox11, Me.GroupBox8, Me.GroupBox9, Me.GroupBox10, Me.GroupBox12, Me.Label39})
         Me.TabPage5.Controls.AddRange(New Control() {Me.GroupBox14, Me.GroupBox15, Me.GroupBox16, Me.GroupBox24, Me.GroupBox19, Me.GroupBox17,
-            Me.GroupBox13, Me.GroupBox18})
+            Me.GroupBox18})
         Me.TabControl2.TabPages.AddRange(New TabPage() {Me.TabPage3, Me.TabPage4, Me.TabPage5})
         Me.TabControl1.TabPages.AddRange(New TabPage() {Me.TabPage1, Me.TabPage2})
         Me.ComboBox6.Text = "はがき"

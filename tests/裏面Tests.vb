@@ -80,7 +80,7 @@ Public Class 裏面Tests
         Assert.True(f.縦書きVToolStripMenuItem.Checked)
         Dim 縦 = 画素(f)
         f.横書きHToolStripMenuItem.PerformClick()
-        Assert.True(f.RadioButton2.Checked)
+        Assert.True(f.RadioButton6.Checked)
         Assert.True(f.横書きHToolStripMenuItem.Checked)
         Assert.False(f.縦書きVToolStripMenuItem.Checked)
         Assert.NotEqual(縦, 画素(f))
