@@ -71,6 +71,22 @@ Public Class 住所録Tests
     End Sub
 
     <Fact>
+    Public Sub 宛名印刷タブに何度入っても1回で1件進む()
+        Dim f = 新しいForm1()
+        f.開く(住所録ファイル("一郎", "二郎", "三郎", "四郎"))
+        File.WriteAllLines(Path.Combine(Application.StartupPath, "オーナー情報.txt"), {"差出 人", "会社", "部署", "役職", "メモ"})
+        For i As Integer = 1 To 3
+            f.TabControl1.SelectedIndex = 1
+            f.TabControl1.SelectedIndex = 0
+        Next
+        f.進むToolStripButton.PerformClick()
+        Assert.Equal("2 / 4", f.ToolStripTextBox1.Text)
+        f.TabControl1.SelectedIndex = 1
+        f.進むToolStripButton.PerformClick()
+        Assert.Equal("三郎", f.名前TextBox.Text)
+    End Sub
+
+    <Fact>
     Public Sub 住所録でないファイルは空の状態のまま知らせる()
         Dim f = 新しいForm1()
         Dim p As String = Path.GetTempFileName()
