@@ -359,7 +359,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub 地図Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 地図Button.Click
+    Private Sub 地図Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 地図Button.Click, ToolStripButton4.Click
         開くURL("https://www.google.co.jp/maps?q=" & Uri.EscapeDataString(Me.都道府県ComboBox.Text & Me.市町村TextBox.Text))
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
