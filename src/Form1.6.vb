@@ -47,6 +47,7 @@ Partial Public Class Form1
             c(i).Text = r(項目名(i)).ToString
         Next
         表示中 = False
+        追加中 = False
         Me.ToolStripTextBox1.Text = (現在位置 + 1) & " / " & 住所Table.Rows.Count
         Me.ListBox1.SelectedIndex = 現在位置
         Me.ListBox2.SelectedIndex = 現在位置
@@ -102,7 +103,6 @@ Partial Public Class Form1
             If Not 住所Table.Columns.Contains(n) Then 住所Table.Columns.Add(n)
         Next
         ファイル名 = path
-        追加中 = False
         一覧更新()
         現在位置 = Math.Min(位置, 住所Table.Rows.Count - 1)
         ShowDB()
@@ -208,7 +208,6 @@ Partial Public Class Form1
         Dim r As DataRow = 住所Table.NewRow()
         欄から書く(r)
         住所Table.Rows.Add(r)
-        追加中 = False
         一覧更新()
         移動(住所Table.Rows.Count - 1)
     End Sub
