@@ -49,11 +49,13 @@ Partial Public Class Form1
         Me.PictureBox1.Invalidate()
     End Sub
 
-    '用紙を変えたら位置の上限を合わせ、封筒なら添字を使えるようにする（TabControl2 の Case 0, 1 と同じ）
+    '用紙を変えたら表面・裏面の位置の上限を合わせ、封筒なら添字を使えるようにする（TabControl2 の Case 0, 1 と同じ）
     Private Sub ComboBox6_SelectedIndexChanged() Handles ComboBox6.SelectedIndexChanged
         V_point()
+        V_point2()
         Me.CheckBox17.Enabled = Me.ComboBox6.Text <> "はがき"
         ReLoad()
+        Me.PictureBox3.Invalidate()
     End Sub
 
     ''' <summary>

@@ -41,12 +41,6 @@ Partial Public Class Form1
         V_point2()
     End Sub
 
-    '用紙を変えたら裏面の位置の上限も合わせる
-    Private Sub 裏面用紙() Handles ComboBox6.SelectedIndexChanged
-        V_point2()
-        PictureBox3.Invalidate()
-    End Sub
-
     '裏面の入力が変わったら描き直す
     Private Sub 裏面再描画() Handles NumericUpDown25.ValueChanged, NumericUpDown26.ValueChanged, NumericUpDown27.ValueChanged, _
                  NumericUpDown28.ValueChanged, NumericUpDown29.ValueChanged, NumericUpDown30.ValueChanged, NumericUpDown31.ValueChanged, _
