@@ -317,6 +317,7 @@ Partial Public Class Form1
                     End If
 
                     Me.GroupBox21.Visible = False
+                    連名表示()
                     ' ComboBox4 and ComboBox7 are emptied on every entry to this tab because both
                     ' are refilled further down. Without these clears, each visit would append
                     ' another copy of their items.
@@ -326,6 +327,7 @@ Partial Public Class Form1
 
                     Me.NumericUpDown37.Value = 1
 
+                    Me.Label169.Text = Me.PrintDocument1.PrinterSettings.PrinterName
                     Me.宛名通信面印刷BToolStripMenuItem.Enabled = True
                     Me.宛名印刷ToolStripButton.Enabled = True
                     Me.宛名印刷HToolStripMenuItem1.Enabled = True
@@ -660,6 +662,13 @@ Partial Public Class Form1
                 Me.裏面差出人名QToolStripMenuItem.Enabled = False
                 Me.裏面電話番号TToolStripMenuItem.Enabled = False
                 Me.Button18.Visible = True
+                ' The back page disables these for envelopes; the front pages always use them.
+                Me.GroupBox6.Enabled = True
+                Me.GroupBox9.Enabled = True
+                Me.GroupBox10.Enabled = True
+                Me.GroupBox13.Enabled = True
+                Me.GroupBox23.Enabled = True
+                Me.GroupBox18.Enabled = True
 
                 Me.Text = "宛名印刷 基本レイアウト（" + Me.ComboBox6.Text + "）"
                 Me.TabPage2.Text = "宛名印刷 基本レイアウト（" + Me.ComboBox6.Text + "）"
@@ -752,6 +761,7 @@ Partial Public Class Form1
                 Me.住所AToolStripMenuItem.Enabled = False
                 Me.宛名NToolStripMenuItem.Enabled = False
                 Me.差出人名MToolStripMenuItem.Enabled = False
+                Me.表面添字RToolStripMenuItem.Enabled = False
 
                 Me.裏面文面SToolStripMenuItem.Enabled = True
                 Me.裏面文面2JToolStripMenuItem.Enabled = True

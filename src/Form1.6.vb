@@ -5,6 +5,8 @@ Partial Public Class Form1
     ''' 住所録の項目（列名）。欄() と同じ順に並べる。
     ''' </summary>
     Friend Shared ReadOnly 項目名 As String() = {"名前", "カナ", "分類", "郵便番号1", "郵便番号2", "都道府県", "市町村", "電話番号", "携帯番号", "FAX", "備考", "携帯メール", "PCメール", "URL", "配偶者", "子供1", "子供2", "子供3"}
+    ''' <summary>登録日（登録した日）と更新日（登録・修正した日）の列。この列の無い住所録では空。</summary>
+    Friend Shared ReadOnly 日付名 As String() = {"登録日", "更新日"}
     ''' <summary>
     ''' 開いている住所録。1 件 1 行で、XML ファイルに読み書きする。
     ''' </summary>
@@ -26,6 +28,8 @@ Partial Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '空の状態（新規と開くだけ使える）
         Setting2.SetDefault()
+        '保存した見た目（ツールバーの色、大きいフォントでの行の位置）を 設定2 の OK と同じく当てはめる
+        設定2.Button1_Click(Me, e)
         sp1sd2 = Me.SplitContainer1.SplitterDistance
     End Sub
 
@@ -45,15 +49,38 @@ Partial Public Class Form1
         表示中 = True
         For i As Integer = 0 To 項目名.Length - 1
             c(i).Text = r(項目名(i)).ToString
+            '元に戻すのは表示してから入力した分だけ（Mono は Text を替えても履歴を残す）
+            If TypeOf c(i) Is TextBoxBase Then CType(c(i), TextBoxBase).ClearUndo()
         Next
         表示中 = False
         追加中 = False
+        Me.元に戻すUToolStripButton.Enabled = False
+        Me.元に戻すToolStripMenuItem.Enabled = False
+        Me.元に戻すToolStripMenuItem1.Enabled = False
+        '登録日とその曜日、更新日
+        Me.Label151.Text = 日付(r("登録日"))
+        Me.Label153.Text = If(IsDBNull(r("登録日")), "", "日月火水木金土"(CDate(r("登録日")).DayOfWeek))
+        Me.Label155.Text = 日付(r("更新日"))
         Me.ToolStripTextBox1.Text = (現在位置 + 1) & " / " & 住所Table.Rows.Count
         Me.ListBox1.SelectedIndex = 現在位置
         Me.ListBox2.SelectedIndex = 現在位置
         Me.ListBox3.SelectedIndex = 現在位置
         Me.ListBox1.Enabled = True
         Setting3.SetDefault()
+    End Sub
+
+    Private Shared Function 日付(ByVal d As Object) As String
+        Return If(IsDBNull(d), "", CDate(d).ToString("yyyy\/MM\/dd"))
+    End Function
+
+    '項目と日付の列のうち、住所録に無いものを足す
+    Private Sub 列をそろえる()
+        For Each n As String In 項目名
+            If Not 住所Table.Columns.Contains(n) Then 住所Table.Columns.Add(n)
+        Next
+        For Each n As String In 日付名
+            If Not 住所Table.Columns.Contains(n) Then 住所Table.Columns.Add(n, GetType(Date))
+        Next
     End Sub
 
     '一覧（名前, カナ, 分類）を住所録の順に作り直す
@@ -74,6 +101,7 @@ Partial Public Class Form1
             c.Text = ""
         Next
         表示中 = False
+        Me.Label151.Text = "" : Me.Label153.Text = "" : Me.Label155.Text = ""
     End Sub
 
     '1 件もないときは空の状態に戻す
@@ -99,9 +127,7 @@ Partial Public Class Form1
             Return
         End If
         住所Table = ds.Tables(0)
-        For Each n As String In 項目名
-            If Not 住所Table.Columns.Contains(n) Then 住所Table.Columns.Add(n)
-        Next
+        列をそろえる()
         ファイル名 = path
         一覧更新()
         現在位置 = Math.Min(位置, 住所Table.Rows.Count - 1)
@@ -173,9 +199,7 @@ Partial Public Class Form1
         '保存していない新しい住所録
         Dim ds As New DataSet("住所録")
         住所Table = ds.Tables.Add("住所")
-        For Each n As String In 項目名
-            住所Table.Columns.Add(n)
-        Next
+        列をそろえる()
         ファイル名 = ""
         一覧更新()
         追加_Click(sender, e)
@@ -184,7 +208,7 @@ Partial Public Class Form1
     Private Sub 追加_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 追加ToolStripMenuItem.Click, 追加ToolStripButton.Click, 追加AToolStripMenuItem1.Click
         '空の欄に 1 件を入力して登録を待つ
         欄を空に()
-        For Each c As Control In New Control() {配偶者TextBox, Label21, 子供1TextBox, Label27, 子供2TextBox, 子供3TextBox}
+        For Each c As Control In New Control() {配偶者TextBox, Label21, 子供1TextBox, Label27, 子供2TextBox, 子供3TextBox, 備考TextBox, Label8}
             c.Visible = True
         Next
         追加中 = True
@@ -207,6 +231,8 @@ Partial Public Class Form1
         If Not 追加中 Then Return
         Dim r As DataRow = 住所Table.NewRow()
         欄から書く(r)
+        r("登録日") = Today
+        r("更新日") = Today
         住所Table.Rows.Add(r)
         一覧更新()
         移動(住所Table.Rows.Count - 1)
@@ -224,6 +250,7 @@ Partial Public Class Form1
     Private Sub 修正_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修正ToolStripButton.Click, 修正ToolStripMenuItem.Click
         If 追加中 OrElse 住所Table Is Nothing OrElse 住所Table.Rows.Count = 0 Then Return
         欄から書く(住所Table.Rows(現在位置))
+        住所Table.Rows(現在位置)("更新日") = Today
         一覧更新()
         移動(現在位置)
     End Sub
@@ -321,14 +348,28 @@ Partial Public Class Form1
         Me.Button27.Visible = Me.携帯メールTextBox.Text <> ""
     End Sub
 
+    '都道府県（ComboBox）では選んだ文字を切り取り・コピーし、そこへ貼り付ける
     Private Sub 切り取り_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 切り取りTToolStripButton.Click, 切り取りTToolStripMenuItem.Click, 切り取りToolStripMenuItem.Click
-        If TypeOf 選択欄 Is TextBoxBase Then CType(選択欄, TextBoxBase).Cut()
+        If TypeOf 選択欄 Is TextBoxBase Then
+            CType(選択欄, TextBoxBase).Cut()
+        ElseIf TypeOf 選択欄 Is ComboBox Then
+            コピー_Click(sender, e)
+            CType(選択欄, ComboBox).SelectedText = ""
+        End If
     End Sub
     Private Sub コピー_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles コピーCToolStripButton.Click, コピーCToolStripMenuItem.Click, コピーCToolStripMenuItem1.Click
-        If TypeOf 選択欄 Is TextBoxBase Then CType(選択欄, TextBoxBase).Copy()
+        If TypeOf 選択欄 Is TextBoxBase Then
+            CType(選択欄, TextBoxBase).Copy()
+        ElseIf TypeOf 選択欄 Is ComboBox AndAlso CType(選択欄, ComboBox).SelectedText <> "" Then
+            Clipboard.SetText(CType(選択欄, ComboBox).SelectedText)
+        End If
     End Sub
     Private Sub 貼り付け_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 貼り付けPToolStripButton.Click, 貼り付けPToolStripMenuItem.Click, 貼り付けPToolStripMenuItem1.Click
-        If TypeOf 選択欄 Is TextBoxBase Then CType(選択欄, TextBoxBase).Paste()
+        If TypeOf 選択欄 Is TextBoxBase Then
+            CType(選択欄, TextBoxBase).Paste()
+        ElseIf TypeOf 選択欄 Is ComboBox Then
+            CType(選択欄, ComboBox).SelectedText = Clipboard.GetText()
+        End If
     End Sub
     Private Sub 元に戻す_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 元に戻すUToolStripButton.Click, 元に戻すToolStripMenuItem.Click, 元に戻すToolStripMenuItem1.Click
         If TypeOf 選択欄 Is TextBoxBase Then CType(選択欄, TextBoxBase).Undo()

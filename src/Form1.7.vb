@@ -39,7 +39,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' 表面のプレビューを描き直す。差出人側の位置と、いま表示している 1 件の欄が変わったときも呼ばれる。
     ''' </summary>
-    Public Sub ReLoad() Handles NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown15.ValueChanged, _
+    Public Sub ReLoad() Handles NumericUpDown1.ValueChanged, NumericUpDown2.ValueChanged, NumericUpDown3.ValueChanged, NumericUpDown4.ValueChanged, _
+                               NumericUpDown5.ValueChanged, NumericUpDown6.ValueChanged, NumericUpDown7.ValueChanged, NumericUpDown8.ValueChanged, _
+                               NumericUpDown9.ValueChanged, NumericUpDown10.ValueChanged, NumericUpDown11.ValueChanged, NumericUpDown12.ValueChanged, _
+                               NumericUpDown42.ValueChanged, NumericUpDown43.ValueChanged, NumericUpDown44.ValueChanged, _
+                               NumericUpDown13.ValueChanged, NumericUpDown14.ValueChanged, NumericUpDown15.ValueChanged, _
                                NumericUpDown16.ValueChanged, NumericUpDown17.ValueChanged, NumericUpDown18.ValueChanged, _
                                NumericUpDown19.ValueChanged, NumericUpDown20.ValueChanged, NumericUpDown21.ValueChanged, _
                                NumericUpDown22.ValueChanged, NumericUpDown23.ValueChanged, NumericUpDown24.ValueChanged, _
@@ -108,7 +112,7 @@ Partial Public Class Form1
         '住所・名前は 簡易宛名印刷 と同じ規則で改行する
         Dim 住所 As String = Replace(Me.市町村TextBox.Text.Replace(" ", ""), TextBox1.Text, TextBox1.Text & ControlChars.NewLine & Space(NumericUpDown7.Value * -1))
         住所 = Replace(住所, TextBox2.Text, TextBox2.Text & ControlChars.NewLine & Space(NumericUpDown8.Value * -1 + 30))
-        If Me.RadioButton11.Checked Then
+        If Me.RadioButton11.Checked AndAlso 住所 <> "" Then
             For i As Integer = 0 To 9
                 住所 = 住所.Replace(CStr(i), "〇一二三四五六七八九"(i)).Replace(ChrW(&HFF10 + i), "〇一二三四五六七八九"(i))
             Next
@@ -166,8 +170,10 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' 横書きは x, y から。縦書きは 1 行を 1 列にして 1 字ずつ上から描き、x を 1 列目の右端として列を右から左へ並べる。
+    ''' 空の文字（VB の Replace は空文字に Nothing を返す）は何も描かない。
     ''' </summary>
     Private Sub 文字描画(ByVal g As Graphics, ByVal s As String, ByVal f As Font, ByVal x As Single, ByVal y As Single, ByVal 縦 As Boolean)
+        If s = "" Then Return
         Using m As Font = mmFont(f)
             If Not 縦 Then
                 g.DrawString(s, m, Brushes.Black, x, y)
@@ -234,6 +240,11 @@ Partial Public Class Form1
         ReLoad()
     End Sub
 
+    '連名の欄は、表示中の人に配偶者か子供がいるときだけ出す（Case 1 は入るたびに隠す）
+    Friend Sub 連名表示() Handles 配偶者TextBox.TextChanged, 子供1TextBox.TextChanged, 子供2TextBox.TextChanged, 子供3TextBox.TextChanged
+        Me.GroupBox21.Visible = Me.配偶者TextBox.Text & Me.子供1TextBox.Text & Me.子供2TextBox.Text & Me.子供3TextBox.Text <> ""
+    End Sub
+
     '選んだ項目（会社名・部署・役職・メモ）を差出人の行にする
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Me.Label104.Text = Me.ComboBox4.Text
@@ -282,8 +293,12 @@ Partial Public Class Form1
             .部署TextBox.Text = s(2)
             .役職TextBox.Text = s(3)
             .メモTextBox.Text = s(4)
-            If .ShowDialog() = DialogResult.OK Then ReLoad()
+            If .ShowDialog() <> DialogResult.OK Then Return
         End With
+        '差出人の行の候補を新しい会社名・部署・役職・メモにする（タブを整える前の ComboBox4 は空のまま）
+        s = オーナー情報.読込()
+        If Me.ComboBox4.Items.Count > 0 Then Me.ComboBox4.Items.Clear() : Me.ComboBox4.Items.AddRange(New Object() {s(1), s(2), s(3), s(4)})
+        ReLoad()
     End Sub
 
     Private Sub TabControl1_Deselected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl1.Deselected

@@ -129,10 +129,18 @@ Partial Public Class Form1
 #End Region
 
 #Region "画像"
-    'パスの画像を裏面に載せ、ComboBox5（開いた画像の一覧）に加える
+    'パスの画像を裏面に載せ、ComboBox5（開いた画像の一覧）に加える。画像でないファイルは知らせるだけ
     Private Sub 画像を置く(ByVal path As String)
-        裏面画像 = Image.FromFile(path)
+        Dim 画像 As Image
+        Try
+            画像 = Image.FromFile(path)
+        Catch ex As OutOfMemoryException
+            MessageBox.Show(path & vbCrLf & "画像ファイルではありません。", "画像", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End Try
+        裏面画像 = 画像
         裏面画像.Tag = path
+        Button13.Visible = True
         If Not ComboBox5.Items.Contains(path) Then ComboBox5.Items.Add(path)
         ComboBox5.SelectedItem = path
         CheckBox16.Checked = True
@@ -147,6 +155,7 @@ Partial Public Class Form1
 
     Private Sub 画像消去_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 画像消去DToolStripMenuItem.Click, Button14.Click
         裏面画像 = Nothing
+        Button13.Visible = False
         ComboBox5.SelectedIndex = -1
         PictureBox3.Invalidate()
     End Sub

@@ -26,8 +26,8 @@ Partial Public Class Form1
     Private Sub 全項目印刷ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 全項目印刷ToolStripMenuItem.Click
         一覧 = New List(Of String)
         For Each r As DataRow In 住所Table.Rows
+            If 一覧.Count > 0 Then 一覧.Add("")
             一覧.AddRange(項目一覧(r))
-            一覧.Add("")
         Next
         印刷("一覧")
     End Sub
@@ -52,6 +52,8 @@ Partial Public Class Form1
     Private Sub 印刷(ByVal 内容 As String)
         印刷内容 = 内容
         With PrintDocument1
+            'はがき・封筒は 枚数（NumericUpDown37）だけ刷る
+            .PrinterSettings.Copies = If(内容 = "一覧", 1, NumericUpDown37.Value)
             .DefaultPageSettings.PaperSize = .PrinterSettings.DefaultPageSettings.PaperSize
             If 内容 <> "一覧" Then
                 Dim s As SizeF = 用紙サイズ()

@@ -245,15 +245,15 @@ Partial Class Form1
         Me.子供1TextBox = New TextBox With {.Location = New Point(280, 94), .Width = 120, .ImeMode = ImeMode.Hiragana}
         Me.子供2TextBox = New TextBox With {.Location = New Point(406, 94), .Width = 120, .ImeMode = ImeMode.Hiragana}
         Me.子供3TextBox = New TextBox With {.Location = New Point(532, 94), .Width = 114, .ImeMode = ImeMode.Hiragana}
-        Me.Label3 = New Label With {.Location = New Point(16, 136), .Size = New Size(80, 16), .Text = "郵便番号"}
-        Me.郵便番号1TextBox = New TextBox With {.Location = New Point(100, 132), .Width = 40, .ImeMode = ImeMode.Disable}
-        Me.郵便番号2TextBox = New TextBox With {.Location = New Point(146, 132), .Width = 50, .ImeMode = ImeMode.Disable}
-        Me.Label15 = New Label With {.Location = New Point(204, 136), .Size = New Size(200, 16), .Visible = False}
-        Me.Label4 = New Label With {.Location = New Point(16, 164), .Size = New Size(80, 16), .Text = "都道府県"}
-        Me.都道府県ComboBox = New ComboBox With {.Location = New Point(100, 160), .Width = 120, .ImeMode = ImeMode.Hiragana}
-        Me.Label11 = New Label With {.Location = New Point(16, 192), .Size = New Size(80, 16), .Text = "市町村"}
-        Me.市町村TextBox = New TextBox With {.Location = New Point(100, 188), .Width = 400, .ImeMode = ImeMode.Hiragana, .Multiline = True, .WordWrap = False}
-        Me.地図Button = New Button With {.Location = New Point(506, 188), .Size = New Size(60, 23), .Text = "地図"}
+        Me.Label3 = New Label With {.Location = New Point(16, 148), .Size = New Size(80, 16), .Text = "郵便番号"}
+        Me.郵便番号1TextBox = New TextBox With {.Location = New Point(100, 144), .Width = 40, .ImeMode = ImeMode.Disable}
+        Me.郵便番号2TextBox = New TextBox With {.Location = New Point(146, 144), .Width = 50, .ImeMode = ImeMode.Disable}
+        Me.Label15 = New Label With {.Location = New Point(204, 148), .Size = New Size(200, 16), .Visible = False}
+        Me.Label4 = New Label With {.Location = New Point(16, 176), .Size = New Size(80, 16), .Text = "都道府県"}
+        Me.都道府県ComboBox = New ComboBox With {.Location = New Point(100, 172), .Width = 120, .ImeMode = ImeMode.Hiragana}
+        Me.Label11 = New Label With {.Location = New Point(16, 204), .Size = New Size(80, 16), .Text = "市町村"}
+        Me.市町村TextBox = New TextBox With {.Location = New Point(100, 200), .Width = 400, .ImeMode = ImeMode.Hiragana, .Multiline = True, .WordWrap = False}
+        Me.地図Button = New Button With {.Location = New Point(506, 200), .Size = New Size(60, 23), .Text = "地図"}
         Me.Label6 = New Label With {.Location = New Point(16, 254), .Size = New Size(80, 16), .Text = "電話番号"}
         Me.電話番号TextBox = New TextBox With {.Location = New Point(100, 250), .Width = 150, .ImeMode = ImeMode.Disable}
         Me.Label16 = New Label With {.Location = New Point(256, 254), .Size = New Size(200, 16), .Visible = False}
@@ -283,9 +283,9 @@ Partial Class Form1
         Me.Button11 = New Button With {.Location = New Point(652, 40), .Size = New Size(24, 22), .Text = "×", .Visible = False}
         Me.Button15 = New Button With {.Location = New Point(652, 65), .Size = New Size(24, 22), .Text = "×", .Visible = False}
         Me.Button16 = New Button With {.Location = New Point(652, 94), .Size = New Size(24, 22), .Text = "×", .Visible = False}
-        Me.Button17 = New Button With {.Location = New Point(652, 132), .Size = New Size(24, 22), .Text = "×", .Visible = False}
-        Me.Button19 = New Button With {.Location = New Point(652, 160), .Size = New Size(24, 22), .Text = "×", .Visible = False}
-        Me.Button20 = New Button With {.Location = New Point(652, 188), .Size = New Size(24, 22), .Text = "×", .Visible = False}
+        Me.Button17 = New Button With {.Location = New Point(652, 144), .Size = New Size(24, 22), .Text = "×", .Visible = False}
+        Me.Button19 = New Button With {.Location = New Point(652, 172), .Size = New Size(24, 22), .Text = "×", .Visible = False}
+        Me.Button20 = New Button With {.Location = New Point(652, 200), .Size = New Size(24, 22), .Text = "×", .Visible = False}
         Me.Button21 = New Button With {.Location = New Point(652, 250), .Size = New Size(24, 22), .Text = "×", .Visible = False}
         Me.Button22 = New Button With {.Location = New Point(652, 278), .Size = New Size(24, 22), .Text = "×", .Visible = False}
         Me.Button23 = New Button With {.Location = New Point(652, 306), .Size = New Size(24, 22), .Text = "×", .Visible = False}
@@ -440,8 +440,8 @@ Partial Class Form1
         Me.Label116 = New Label With {.Location = New Point(90, 63), .Size = New Size(14, 16), .Text = "Y"}
         Me.NumericUpDown30 = New NumericUpDown With {.Location = New Point(106, 60), .Width = 60, .Maximum = 235}
         Me.GroupBox24 = New GroupBox With {.Location = New Point(3, 300), .Size = New Size(200, 44), .Text = "電話番号の向き"}
-        Me.RadioButton6 = New RadioButton With {.Location = New Point(8, 18), .Size = New Size(80, 20), .Text = "横書き"}
-        Me.RadioButton7 = New RadioButton With {.Location = New Point(100, 18), .Size = New Size(80, 20), .Text = "縦書き", .Checked = True}
+        Me.RadioButton6 = New RadioButton With {.Location = New Point(8, 18), .Size = New Size(80, 20), .Text = "横書き", .Checked = True}
+        Me.RadioButton7 = New RadioButton With {.Location = New Point(100, 18), .Size = New Size(80, 20), .Text = "縦書き"}
         Me.GroupBox19 = New GroupBox With {.Location = New Point(3, 347), .Size = New Size(200, 44), .Text = "印刷枚数"}
         Me.Label123 = New Label With {.Location = New Point(8, 21), .Size = New Size(40, 16), .Text = "枚数"}
         Me.NumericUpDown37 = New NumericUpDown With {.Location = New Point(50, 18), .Width = 60, .Minimum = 1, .Maximum = 99}

@@ -55,79 +55,81 @@ Public Class 簡易宛名印刷
 
         With Form1
 
-            ' Refresh raises Paint at once, which re-reads Form1, keeping the preview in step with
-            ' the main window's list, navigation and split settings.
+            ' Paint re-reads Form1, keeping the preview in step with the main window's list,
+            ' navigation and split settings. The list and navigation handlers only invalidate, so
+            ' the paint comes after Form1's own handlers have moved to the entry, whatever their
+            ' order (TabControl1 Case 1 adds Form1's handlers again after these).
             AddHandler .ListBox1.Click, Sub()
 
-                                            PictureBox1.Refresh()
+                                            PictureBox1.Invalidate()
 
                                         End Sub
 
             AddHandler .ListBox1.KeyUp, Sub()
 
-                                            PictureBox1.Refresh()
+                                            PictureBox1.Invalidate()
 
                                         End Sub
 
 
             AddHandler .ListBox2.Click, Sub()
 
-                                            PictureBox1.Refresh()
+                                            PictureBox1.Invalidate()
 
                                         End Sub
 
             AddHandler .ListBox2.KeyUp, Sub()
 
-                                            PictureBox1.Refresh()
+                                            PictureBox1.Invalidate()
 
                                         End Sub
 
             AddHandler .ListBox3.Click, Sub()
 
-                                            PictureBox1.Refresh()
+                                            PictureBox1.Invalidate()
 
                                         End Sub
 
             AddHandler .ListBox3.KeyUp, Sub()
 
-                                            PictureBox1.Refresh()
+                                            PictureBox1.Invalidate()
 
                                         End Sub
 
             'レイアウト
             AddHandler .進むToolStripButton.Click, Sub()
 
-                                                       PictureBox1.Refresh()
+                                                       PictureBox1.Invalidate()
 
                                                    End Sub
             AddHandler .戻るToolStripButton.Click, Sub()
 
-                                                       PictureBox1.Refresh()
+                                                       PictureBox1.Invalidate()
 
                                                    End Sub
             AddHandler .連続進ToolStripButton.Click, Sub()
 
-                                                         PictureBox1.Refresh()
+                                                         PictureBox1.Invalidate()
 
                                                      End Sub
             AddHandler .連続戻ToolStripButton.Click, Sub()
 
-                                                         PictureBox1.Refresh()
+                                                         PictureBox1.Invalidate()
 
                                                      End Sub
             AddHandler .最初ToolStripButton.Click, Sub()
 
-                                                       PictureBox1.Refresh()
+                                                       PictureBox1.Invalidate()
 
                                                    End Sub
             AddHandler .最後ToolStripButton.Click, Sub()
 
-                                                       PictureBox1.Refresh()
+                                                       PictureBox1.Invalidate()
 
                                                    End Sub
             AddHandler .開くOToolStripButton.Click, Sub()
 
-                                                        PictureBox1.Refresh()
+                                                        PictureBox1.Invalidate()
 
                                                     End Sub
 
@@ -251,18 +253,26 @@ Public Class 簡易宛名印刷
 
 
             Dim g As Graphics = e.Graphics
+            ' Mono's print Graphics ignores OriginAtMargins, places text at Point positions whatever
+            ' PageUnit is and draws Point fonts 4/3 larger. The page is therefore set in Points,
+            ' moved to the margin corner and scaled to hundredths of an inch, with the font given
+            ' in those units at fnt1's size.
+            g.PageUnit = GraphicsUnit.Point
+            g.TranslateTransform(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F)
+            g.ScaleTransform(0.72F, 0.72F)
+            Dim 印刷字 As New Font(fnt1.FontFamily, fnt1.SizeInPoints / 0.72F, fnt1.Style, GraphicsUnit.World)
 
 
-            ' With OriginAtMargins set, these positions count from the margin corner in hundredths
-            ' of an inch, not from the paper edge.
-            g.DrawString("〒" & ybin1 & "-" & ybin2, fnt1, Brushes.Black, 10, 10)
-            g.DrawString(tdf & Rpstr3, fnt1, Brushes.Black, 10, 50)
+            ' These positions count from the margin corner in hundredths of an inch, not from the
+            ' paper edge.
+            g.DrawString("〒" & ybin1 & "-" & ybin2, 印刷字, Brushes.Black, 10, 10)
+            g.DrawString(tdf & Rpstr3, 印刷字, Brushes.Black, 10, 50)
 
             If .ComboBox7.SelectedIndex = 0 Then
-                g.DrawString(Rpstr1 & "　" & " 様", fnt1, Brushes.Black, 10, 90)
+                g.DrawString(Rpstr1 & "　" & " 様", 印刷字, Brushes.Black, 10, 90)
             End If
             If .ComboBox7.SelectedIndex = 1 Then
-                g.DrawString(Rpstr1 & "　" & " 御中", fnt1, Brushes.Black, 10, 90)
+                g.DrawString(Rpstr1 & "　" & " 御中", 印刷字, Brushes.Black, 10, 90)
             End If
 
 
@@ -301,10 +311,13 @@ Public Class 簡易宛名印刷
         'PrintDialog1に指定したPrintDocumentオブジェクトが対象となる 
         PrintDialog1.Document = PrintDocument1
 
+        'Mono の PrintDialog は OK で印刷方法を替え、プレビューがそれで印刷してしまうので、元の印刷方法を覚えておく
+        Dim 印刷方法 As PrintController = PrintDocument1.PrintController
         'Dialogを表示する 
         dlgResult = PrintDialog1.ShowDialog()
         'ダイアログボックスでOKボタンがクリックされたときプレビューを表示する 
         If dlgResult = Windows.Forms.DialogResult.OK Then
+            PrintDocument1.PrintController = 印刷方法
 
             'PrintDialogで選択されたプリンタ設定を取得する(Document.PrinterSettingsより) 
             PrintDialog1.Document = PrintDocument1
@@ -336,11 +349,10 @@ Public Class 簡易宛名印刷
 
     Private Sub フォントFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles フォントFToolStripMenuItem.Click
         With FontDialog1
-            ' Setting the dialog font first means Cancel leaves fnt1 unchanged, since the dialog
-            ' result is not checked.
+            ' The dialog starts at fnt1. Mono's FontDialog changes Font while the user picks, so
+            ' fnt1 takes it only after OK and Cancel leaves it unchanged.
             .Font = fnt1
-            .ShowDialog()
-            fnt1 = .Font
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then fnt1 = .Font
             PictureBox1.Refresh()
         End With
     End Sub

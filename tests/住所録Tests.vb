@@ -29,6 +29,7 @@ Public Class 住所録Tests
         f.新規NToolStripButton.PerformClick()
         Assert.Equal("", f.名前TextBox.Text)
         Assert.True(f.Button1.Enabled)
+        Assert.True(f.備考TextBox.Visible AndAlso f.Label8.Visible)
         f.名前TextBox.Text = "花子"
         f.Button1.PerformClick()
         Assert.Equal("1 / 1", f.ToolStripTextBox1.Text)
@@ -68,6 +69,32 @@ Public Class 住所録Tests
         g.開く(p)
         Assert.Equal(New Object() {"二郎", "太郎2"}, g.ListBox1.Items.Cast(Of Object).ToArray())
         Assert.Equal("東京都", g.都道府県ComboBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 登録日と曜日と更新日を住所録に残して表示する()
+        Dim p As String = 住所録ファイル("一郎")
+        Dim f = 新しいForm1()
+        f.開く(p)
+        '日付の列の無い住所録は空
+        Assert.Equal("", f.Label151.Text & f.Label153.Text & f.Label155.Text)
+        f.住所Table.Rows(0)("登録日") = #1/4/2020#
+        f.修正ToolStripButton.PerformClick()
+        Assert.Equal("2020/01/04", f.Label151.Text)
+        Assert.Equal("土", f.Label153.Text)
+        Assert.Equal(Color.Blue, f.Label153.ForeColor)
+        Assert.Equal(Today.ToString("yyyy\/MM\/dd"), f.Label155.Text)
+        f.上書き保存SToolStripButton.PerformClick()
+        '新しく登録した件は今日
+        f.追加ToolStripButton.PerformClick()
+        f.名前TextBox.Text = "花子"
+        f.Button1.PerformClick()
+        Assert.Equal(Today.ToString("yyyy\/MM\/dd"), f.Label151.Text)
+        Assert.Equal("日月火水木金土"(Today.DayOfWeek), f.Label153.Text)
+
+        Dim g = 新しいForm1()
+        g.開く(p)
+        Assert.Equal("2020/01/04", g.Label151.Text)
     End Sub
 
     <Fact>

@@ -24,10 +24,13 @@ Public Class 印刷Tests
     End Function
 
     <Fact>
-    Public Sub 宛名通信面印刷は二頁()
+    Public Sub 宛名通信面印刷は二頁で枚数だけ刷る()
         Dim f = 宛名印刷タブ("一郎")
+        Assert.Equal(f.PrintDocument1.PrinterSettings.PrinterName, f.Label169.Text)
+        f.NumericUpDown37.Value = 3
         f.宛名通信面印刷BToolStripMenuItem.PerformClick()
         Assert.Equal(2, 頁数(f))
+        Assert.Equal(3S, f.PrintDocument1.PrinterSettings.Copies)
     End Sub
 
     <Fact>
@@ -68,6 +71,17 @@ Public Class 印刷Tests
     End Sub
 
     <Fact>
+    Public Sub 全項目印刷は最後の人の後に空の行を足さない()
+        Dim f = 宛名印刷タブ("一郎")
+        '余白の内側に 1 人分の項目の行と半行が入る用紙にする
+        Dim 行 As Single = f.Font.SizeInPoints * 1.5F
+        Dim 高さ As Integer = f.PrintDocument1.PrinterSettings.DefaultPageSettings.PaperSize.Height
+        f.PrintDocument1.DefaultPageSettings.Margins = New Margins(100, 100, 100, 高さ - 100 - CInt((住所録.Form1.項目名.Length + 0.5F) * 行 / 0.72F))
+        f.全項目印刷ToolStripMenuItem.PerformClick()
+        Assert.Equal(1, 頁数(f))
+    End Sub
+
+    <Fact>
     Public Sub 宛名印刷で簡易宛名印刷が開き名前に様を付けて描く()
         Dim f = 宛名印刷タブ("一郎")
         f.宛名印刷HToolStripMenuItem1.PerformClick()
@@ -89,6 +103,74 @@ Public Class 印刷Tests
                     Assert.Equal(e.GetPixel(x, y), b.GetPixel(x, y))
                 Next
             Next
+        Finally
+            w.Close()
+        End Try
+    End Sub
+
+    Private Function 絵(ByVal p As PictureBox) As String
+        Using b As New Bitmap(p.Width, p.Height), m As New MemoryStream
+            p.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
+            b.Save(m, Imaging.ImageFormat.Png)
+            Return Convert.ToBase64String(m.ToArray())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub 簡易宛名印刷の絵はタブに入り直しても表示中の人でフォントはキャンセルで変わらない()
+        Dim f = 宛名印刷タブ("一郎", "二郎")
+        f.宛名印刷ToolStripButton.PerformClick()
+        Dim w = 住所録.My.Forms.簡易宛名印刷
+        Try
+            f.TabControl1.SelectedIndex = 0
+            f.TabControl1.SelectedIndex = 1
+            Application.DoEvents()
+            Dim 描いた名前 As String = Nothing
+            AddHandler w.PictureBox1.Paint, Sub() 描いた名前 = f.名前TextBox.Text
+            f.進むToolStripButton.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("二郎", 描いた名前)
+            Dim 前 As String = 絵(w.PictureBox1)
+            応答しながら(Sub() w.フォントFToolStripMenuItem.PerformClick(),
+                     Sub(d)
+                         d.Controls.OfType(Of ListBox)().First(Function(l) l.Items.Contains("36")).SelectedItem = "36"
+                         答える(d, DialogResult.Cancel)
+                     End Sub)
+            Assert.Equal(前, 絵(w.PictureBox1))
+        Finally
+            w.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub 簡易宛名印刷はOKでプレビューを見せ印刷ボタンで一度だけ余白の内側に刷る()
+        Dim f = 宛名印刷タブ("一郎")
+        f.宛名印刷HToolStripMenuItem1.PerformClick()
+        Dim w = 住所録.My.Forms.簡易宛名印刷
+        Try
+            w.ComboBox1.SelectedItem = w.ComboBox1.Items.Cast(Of PaperSize).First(Function(p) p.Width > 0)
+            Dim n = 0
+            AddHandler w.PrintDocument1.EndPrint, Sub() If Not w.PrintDocument1.PrintController.IsPreview Then n += 1
+            Dim 表示前 As Integer = -1
+            Dim 表題 = 応答しながら(Sub() w.Button2.PerformClick(),
+                               Sub(d)
+                                   If TypeOf d IsNot PrintPreviewDialog Then ボタンで閉じる(d, "OK") : Return
+                                   表示前 = n
+                                   Dim t = d.Controls.OfType(Of ToolBar).First()
+                                   GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New ToolBarButtonClickEventArgs(t.Buttons(0))})
+                                   答える(d, DialogResult.Cancel)
+                               End Sub)
+            Assert.Equal(2, 表題.Count)
+            Assert.Equal(0, 表示前)
+            Assert.Equal(1, n)
+            '頁の字は余白（1/100 インチ）の内側から
+            Dim c As New PreviewPrintController
+            w.PrintDocument1.PrintController = c
+            w.PrintDocument1.Print()
+            Dim b As New Bitmap(c.GetPreviewPageInfo()(0).Image)
+            Dim 墨 = (From y In Enumerable.Range(0, b.Height) From x In Enumerable.Range(0, b.Width) Where b.GetPixel(x, y).A > 0 AndAlso b.GetPixel(x, y).R < 128 Select New Point(x, y)).ToList()
+            Assert.True(墨.Min(Function(p) p.X) >= w.PrintDocument1.DefaultPageSettings.Margins.Left)
+            Assert.True(墨.Min(Function(p) p.Y) >= w.PrintDocument1.DefaultPageSettings.Margins.Top)
         Finally
             w.Close()
         End Try

@@ -35,6 +35,38 @@ Public Class 欄Tests
         Assert.Equal("千代田区千代田1-1千代田区千代田1-1", f.市町村TextBox.Text)
     End Sub
 
+    <Fact>
+    Public Sub 別の件に移ると前の件の入力は元に戻せない()
+        Dim f = 新しいForm1()
+        f.開く(住所録ファイル("一郎", "二郎"))
+        f.電話番号TextBox.Focus()
+        Application.DoEvents()
+        f.電話番号TextBox.SelectAll()
+        f.電話番号TextBox.SelectedText = "03-1111-2222"
+        Assert.True(f.元に戻すUToolStripButton.Enabled)
+        f.進むToolStripButton.PerformClick()
+        Assert.False(f.元に戻すUToolStripButton.Enabled)
+        f.電話番号TextBox.Select(f.電話番号TextBox.TextLength, 0)
+        f.電話番号TextBox.SelectedText = "9"
+        f.元に戻すUToolStripButton.PerformClick()
+        f.元に戻すUToolStripButton.PerformClick()
+        Assert.Equal("03-0000-0001", f.電話番号TextBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 都道府県の文字を切り取り貼り付ける()
+        Dim f = 新しいForm1()
+        f.開く(住所録ファイル("一郎"))
+        f.都道府県ComboBox.Focus()
+        Application.DoEvents()
+        f.都道府県ComboBox.Select(0, 2)
+        f.切り取りTToolStripButton.PerformClick()
+        Assert.Equal("都", f.都道府県ComboBox.Text)
+        f.都道府県ComboBox.Select(1, 0)
+        f.貼り付けPToolStripButton.PerformClick()
+        Assert.Equal("都東京", f.都道府県ComboBox.Text)
+    End Sub
+
     Private Shared Function 検索(ByVal f As 住所録.Form1, ByVal 語 As String) As List(Of String)
         Return 応答しながら(Sub() f.検索Button.PerformClick(),
                          Sub(d)
@@ -77,6 +109,9 @@ Public Class 欄Tests
         Assert.Equal(ScrollBars.Horizontal, f.名前TextBox.ScrollBars)
         Assert.Equal(f.名前TextBox.Font.Height + 23, f.名前TextBox.Height)
         Assert.Equal(f.名前TextBox.Bottom + 3, f.配偶者TextBox.Top)
+        '配偶者の行は郵便番号の行にかからない
+        f.配偶者TextBox.Text = "花子"
+        Assert.True(f.配偶者TextBox.Bottom <= f.郵便番号1TextBox.Top)
         f.名前TextBox.Text = "短"
         Assert.Equal(ScrollBars.None, f.名前TextBox.ScrollBars)
     End Sub
@@ -98,6 +133,10 @@ Public Class 欄Tests
             d.Button1.PerformClick()
             Assert.Equal(20.0F, f.名前TextBox.Font.Size)
             Assert.True(f.ReturnDialog)
+            '保存したファイルは変えていない設定も残す（Mono の Save は空にする）
+            住所録.My.Settings.Reload()
+            Assert.Equal(Color.White, 住所録.My.Settings.Panel)
+            Assert.Equal(20.0F, 住所録.My.Settings.名前TextBox.Size)
         Finally
             住所録.My.Settings.Reset()
         End Try

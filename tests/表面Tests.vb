@@ -102,6 +102,71 @@ Public Class 表面Tests
     End Sub
 
     <Fact>
+    Public Sub 市町村や名前の無い人と差出人の行が無い縦書きでも描ける()
+        Dim f = 新しいForm1()
+        f.開く(住所録ファイル("一郎", "二郎"))
+        f.住所Table.Rows(1)("市町村") = ""
+        f.住所Table.Rows(1)("名前") = ""
+        File.WriteAllLines(オーナー, {"差出 人", "会社", "部署", "役職", "メモ"})
+        f.TabControl1.SelectedIndex = 1
+        f.CheckBox11.Checked = True
+        f.進むToolStripButton.PerformClick()
+        Assert.True(f.RadioButton11.Checked AndAlso f.RadioButton1.Checked)
+        Assert.NotEmpty(絵(f))
+    End Sub
+
+    <Fact>
+    Public Sub 矢印で位置を変えると描き直す()
+        Dim f = タブのForm1()
+        Dim n As Integer = 0
+        AddHandler f.PictureBox1.Invalidated, Sub() n += 1
+        f.NumericUpDown1.UpButton()
+        Assert.True(n > 0)
+        n = 0
+        f.NumericUpDown44.UpButton()
+        Assert.True(n > 0)
+    End Sub
+
+    <Fact>
+    Public Sub 封筒で裏面に行っても表面の位置を変えられ添字は裏面で使えない()
+        Dim f = タブのForm1()
+        f.ComboBox6.Text = "長形3号"
+        f.CheckBox17.Checked = True
+        Assert.True(f.表面添字RToolStripMenuItem.Enabled)
+        f.TabControl2.SelectedIndex = 2
+        Assert.False(f.表面添字RToolStripMenuItem.Enabled)
+        Assert.False(f.GroupBox6.Enabled)
+        f.TabControl2.SelectedIndex = 0
+        For Each g As GroupBox In {f.GroupBox6, f.GroupBox9, f.GroupBox10, f.GroupBox13, f.GroupBox23, f.GroupBox18}
+            Assert.True(g.Enabled)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub 連名の欄は配偶者か子供のいる人のときだけ出る()
+        Dim f = 新しいForm1()
+        f.開く(住所録ファイル("一郎", "二郎"))
+        f.住所Table.Rows(0)("子供2") = "三太"
+        f.ShowDB()
+        File.WriteAllLines(オーナー, {"差出 人", "会社", "部署", "役職", "メモ"})
+        f.TabControl1.SelectedIndex = 1
+        Assert.True(f.GroupBox21.Visible)
+        f.進むToolStripButton.PerformClick()
+        Assert.False(f.GroupBox21.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub オーナー情報を変えると差出人の行の候補も変わる()
+        Dim f = タブのForm1()
+        応答しながら(Sub() f.オーナー情報ToolStripButton1.PerformClick(),
+                 Sub(d)
+                     DirectCast(d, 住所録.オーナー情報).会社TextBox.Text = "新会社"
+                     DirectCast(d, 住所録.オーナー情報).Button1.PerformClick()
+                 End Sub)
+        Assert.Equal("新会社", f.ComboBox4.Items(0))
+    End Sub
+
+    <Fact>
     Public Sub フォントメニューで見出しの書体が変わる()
         Dim f = タブのForm1()
         応答しながら(Sub() f.宛名NToolStripMenuItem.PerformClick(),

@@ -68,24 +68,37 @@ Public Class 裏面Tests
         Assert.Equal({"青.png"}, f.lvFolder.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         f.lvFolder.Items(0).Selected = True
         Assert.True(青() > 0)
+        Assert.True(f.Button13.Visible)
+        '画像でないファイルは知らせるだけで、載せた画像はそのまま
+        File.WriteAllText(Path.Combine(d, "文.png"), "画像ではない")
+        f.tvFolders.SelectedNode = Nothing
+        f.tvFolders.SelectedNode = n
+        Dim 表題 = 応答しながら(Sub() f.lvFolder.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "文.png").Selected = True,
+                           Sub(m) 答える(m, DialogResult.OK))
+        Assert.Equal({"画像"}, 表題)
+        Assert.True(青() > 0)
         f.画像消去DToolStripMenuItem.PerformClick()
         Assert.Equal(0, 青())
+        Assert.False(f.Button13.Visible)
     End Sub
 
     <Fact>
-    Public Sub 電話番号を縦書きと横書きで切り替える()
+    Public Sub 電話番号は既定で用紙に収まり縦書きと横書きで切り替える()
         Dim f = 裏面タブ()
-        f.NumericUpDown40.Value = 50
+        Dim 墨 = Function() 画素(f).Count(Function(c) Color.FromArgb(c).R < 128)
+        '新しいレイアウトの電話番号は、用紙の中ほどに動かしたときと同じだけ描かれる（はみ出さない）
+        Dim 既定 = 墨()
         f.NumericUpDown41.Value = 50
-        Assert.True(f.縦書きVToolStripMenuItem.Checked)
-        Dim 縦 = 画素(f)
-        f.横書きHToolStripMenuItem.PerformClick()
-        Assert.True(f.RadioButton6.Checked)
+        Assert.InRange(既定, 墨() - 10, 墨() + 10)
         Assert.True(f.横書きHToolStripMenuItem.Checked)
-        Assert.False(f.縦書きVToolStripMenuItem.Checked)
-        Assert.NotEqual(縦, 画素(f))
+        Dim 横 = 画素(f)
         f.縦書きVToolStripMenuItem.PerformClick()
-        Assert.Equal(縦, 画素(f))
+        Assert.True(f.RadioButton7.Checked)
+        Assert.True(f.縦書きVToolStripMenuItem.Checked)
+        Assert.False(f.横書きHToolStripMenuItem.Checked)
+        Assert.NotEqual(横, 画素(f))
+        f.横書きHToolStripMenuItem.PerformClick()
+        Assert.Equal(横, 画素(f))
     End Sub
 
     <Fact>

@@ -10,4 +10,16 @@ Public Class 起動Tests
         Assert.False(f.TabControl1.Enabled)
         Assert.Equal("ｸﾞﾙｰﾌﾟ :", f.Label148.Text)
     End Sub
+
+    <Fact>
+    Public Sub 起動すると保存したフォントで行を並べツールバーに色を付ける()
+        住所録.My.Settings.カナTextBox = New Font(住所録.My.Settings.カナTextBox.FontFamily, 16)
+        Try
+            Dim f = 新しいForm1()
+            Assert.True(f.名前TextBox.Top > f.カナTextBox.Bottom)
+            Assert.NotNull(f.ToolStrip1.BackgroundImage)
+        Finally
+            住所録.My.Settings.Reset()
+        End Try
+    End Sub
 End Class

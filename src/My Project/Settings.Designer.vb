@@ -611,6 +611,16 @@ Namespace My
                 Me("住所録ToolBar下部") = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Mono の Save はこの実行で変えていない設定を空の値で書くので、どの設定も自分自身に書き直してから保存する。
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each p As SettingsProperty In Me.Properties
+                Me(p.Name) = Me(p.Name)
+            Next
+            MyBase.Save()
+        End Sub
     End Class
 End Namespace
 
