@@ -108,13 +108,6 @@ Public Class 印刷Tests
         End Try
     End Sub
 
-    Private Function 絵(ByVal p As PictureBox) As String
-        Using b As New Bitmap(p.Width, p.Height), m As New MemoryStream
-            p.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
-            b.Save(m, Imaging.ImageFormat.Png)
-            Return Convert.ToBase64String(m.ToArray())
-        End Using
-    End Function
 
     <Fact>
     Public Sub 簡易宛名印刷の絵はタブに入り直しても表示中の人でフォントはキャンセルで変わらない()

@@ -83,6 +83,15 @@ Public Module 画面操作
         Return p
     End Function
 
+    ''' <summary>PictureBox の絵（PNG を Base64 にした文字列。絵が同じか比べる）。</summary>
+    Public Function 絵(ByVal p As PictureBox) As String
+        Using b As New Bitmap(p.Width, p.Height), m As New MemoryStream
+            p.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
+            b.Save(m, Imaging.ImageFormat.Png)
+            Return Convert.ToBase64String(m.ToArray())
+        End Using
+    End Function
+
     ''' <summary>開いたモーダル画面（メッセージなど）を 結果 で閉じる。</summary>
     Public Sub 答える(ByVal f As Form, ByVal 結果 As DialogResult)
         f.DialogResult = 結果

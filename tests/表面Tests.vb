@@ -14,11 +14,7 @@ Public Class 表面Tests
     End Function
 
     Private Function 絵(ByVal f As 住所録.Form1) As String
-        Using b As New Bitmap(f.PictureBox1.Width, f.PictureBox1.Height), m As New MemoryStream
-            f.PictureBox1.DrawToBitmap(b, New Rectangle(0, 0, b.Width, b.Height))
-            b.Save(m, Imaging.ImageFormat.Png)
-            Return Convert.ToBase64String(m.ToArray())
-        End Using
+        Return 画面操作.絵(f.PictureBox1)
     End Function
 
     <Fact>
