@@ -295,7 +295,7 @@ Partial Class Form1
         Me.SplitContainer2 = New SplitContainer With {.Location = New Point(3, 27), .Size = New Size(300, 553), .Orientation = Orientation.Horizontal, .SplitterDistance = 260, .Visible = False}
         Me.tvFolders = New TreeView With {.Dock = DockStyle.Fill, .ImageList = Me.ImageList1}
         Me.lvFolder = New ListView With {.Dock = DockStyle.Fill, .View = View.List, .SmallImageList = Me.ImageList1}
-        Me.Button18 = New Button With {.Location = New Point(307, 26), .Size = New Size(70, 23), .Text = "印刷"}
+        Me.Button18 = New Button With {.Location = New Point(307, 26), .Size = New Size(70, 23)}
         Me.Label135 = New Label With {.Location = New Point(415, 30), .Size = New Size(40, 16), .Text = "用紙 :"}
         Me.ComboBox6 = New ComboBox With {.Location = New Point(457, 27), .Size = New Size(110, 21), .DropDownStyle = ComboBoxStyle.DropDownList}
         Me.Panel6 = New Panel With {.Location = New Point(307, 52), .Size = New Size(260, 384), .BorderStyle = BorderStyle.FixedSingle}

@@ -7,6 +7,10 @@ set -e
 running() { lpstat -r 2>/dev/null | grep -q "is running"; }
 running || /usr/sbin/cupsd
 for i in 1 2 3 4 5 6 7 8 9 10; do running && break; sleep 1; done
-lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E
+# The driver's PPD less its custom page size, which Mono lists as a paper of size 0 x 0.
+sed -e '/^\*VariablePaperSize/d' -e '/^\*NonUIOrderDependency.*CustomPageSize/d' \
+    -e '/^\*CustomPageSize/,/^\*End/d' -e '/^\*ParamCustomPageSize/d' \
+    /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd >/tmp/PDF.ppd
+lpadmin -p PDF -v cups-pdf:/ -P /tmp/PDF.ppd -E
 lpadmin -d PDF
 lpstat -d

@@ -141,7 +141,7 @@ Public Class 印刷Tests
         f.宛名印刷HToolStripMenuItem1.PerformClick()
         Dim w = 住所録.My.Forms.簡易宛名印刷
         Try
-            w.ComboBox1.SelectedItem = w.ComboBox1.Items.Cast(Of PaperSize).First(Function(p) p.Width > 0)
+            w.ComboBox1.SelectedIndex = 0 '一覧の最初の用紙（大きさのあるもの）
             Dim n = 0
             AddHandler w.PrintDocument1.EndPrint, Sub() If Not w.PrintDocument1.PrintController.IsPreview Then n += 1
             Dim 表示前 As Integer = -1
