@@ -7,27 +7,27 @@ Public Class Class1
     ''' </summary>
     Public Shared Sub Read()
 
-        Dim sr As New StreamReader(Application.StartupPath & "\" & FileName)
+        Using sr As New StreamReader(Application.StartupPath & "\" & FileName)
 
-        Dim frm1 As Form1 = Form1
-        With frm1
-            .ComboBox6.Text = sr.ReadLine()
-            .V_point()
-            .TextBox1.Text = sr.ReadLine()
-            .TextBox2.Text = sr.ReadLine()
-            .TextBox3.Text = sr.ReadLine()
-            .TextBox4.Text = sr.ReadLine()
-            .TextBox8.Text = sr.ReadLine()
-            .TextBox9.Text = sr.ReadLine()
-            .Label104.Text = sr.ReadLine()
-            For Each n As NumericUpDown In 数値()
-                n.Value = CDec(sr.ReadLine())
-            Next
-            ' 文字が前と同じだと TextChanged が起きないので、改行の入力欄はここで合わせる
-            .分割入力設定()
-        End With
+            Dim frm1 As Form1 = Form1
+            With frm1
+                .ComboBox6.Text = sr.ReadLine()
+                .V_point()
+                .TextBox1.Text = sr.ReadLine()
+                .TextBox2.Text = sr.ReadLine()
+                .TextBox3.Text = sr.ReadLine()
+                .TextBox4.Text = sr.ReadLine()
+                .TextBox8.Text = sr.ReadLine()
+                .TextBox9.Text = sr.ReadLine()
+                .Label104.Text = sr.ReadLine()
+                For Each n As NumericUpDown In 数値()
+                    n.Value = CDec(sr.ReadLine())
+                Next
+                ' 文字が前と同じだと TextChanged が起きないので、改行の入力欄はここで合わせる
+                .分割入力設定()
+            End With
 
-        sr.Close()
+        End Using
 
     End Sub
     ''' <summary>

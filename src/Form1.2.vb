@@ -282,13 +282,15 @@ Partial Public Class Form1
 
                     ' The owner file is read by position: five lines in a fixed order, and the
                     ' second to fifth become the ComboBox4 items below. ReadLine returns Nothing
-                    ' past the end of the file, so a shorter file leaves the later variables
-                    ' Nothing.
+                    ' past the end of the file, so a line a shorter file lacks is taken as empty,
+                    ' as オーナー情報.読込 does.
                     Dim userName As String = r.ReadLine
-                    Dim Mycompany As String = r.ReadLine
-                    Dim MyDept As String = r.ReadLine
-                    Dim MyPost As String = r.ReadLine
-                    Dim MyMemo As String = r.ReadLine
+                    Dim Mycompany As String = If(r.ReadLine, "")
+                    Dim MyDept As String = If(r.ReadLine, "")
+                    Dim MyPost As String = If(r.ReadLine, "")
+                    Dim MyMemo As String = If(r.ReadLine, "")
+                    ' Only these five lines are read, so the reader is closed at once.
+                    r.Close()
 
                     Me.Text = "宛名印刷 基本レイアウト（" + Me.ComboBox6.Text + "）"
 
@@ -572,10 +574,6 @@ Partial Public Class Form1
                         Class1.SetDefault()
                     End If
 
-                    ' The reader stays open for the whole branch and is closed only here. Any
-                    ' early exit added above must close it first.
-                    r.Close()
-
                 Else
 
                     Select Case (MessageBox.Show("オーナー情報が登録されていません。 今すぐ登録しますか?", "確認", MessageBoxButtons.YesNo))
@@ -623,9 +621,10 @@ Partial Public Class Form1
 
         End If
 
-        ' Button18 is hidden only while tab 1 shows the back layout.
+        ' Button18 is hidden only while tab 1 shows the back layout. Selecting comes before the
+        ' switch, so the page being entered is e.TabPageIndex.
         ' TabControl2_SelectedIndexChanged sets it the same way.
-        If Me.TabControl1.SelectedIndex = 1 And Me.TabControl2.SelectedIndex = 2 Then
+        If e.TabPageIndex = 1 And Me.TabControl2.SelectedIndex = 2 Then
             Me.Button18.Visible = False
         Else
             Me.Button18.Visible = True

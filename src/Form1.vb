@@ -225,18 +225,20 @@ Partial Public Class Form1
         ' DimGray whatever the setting.
         Dim Pen1 As New Pen(My.Settings.LabelText, 1)
         Dim g As Graphics = Panel1.CreateGraphics()
-        g.DrawLine(New Pen(Color.DimGray, 1), XX, YY, XX, YY2)
-        g.DrawLine(New Pen(Color.DimGray, 1), XX1, YY1, XX2, YY1)
-        g.DrawLine(New Pen(Color.DimGray, 1), aaa, aaa2, aaa1, aaa2)
-        g.DrawLine(New Pen(Color.DimGray, 1), aaa11, aaa3, aaa11, aaa4)
-        g.DrawLine(New Pen(Color.DimGray, 1), bbb3, bbb1, bbb3, bbb5)
-        g.DrawLine(New Pen(Color.DimGray, 1), bbb, bbb4, bbb2, bbb4)
+        g.DrawLine(Pens.DimGray, XX, YY, XX, YY2)
+        g.DrawLine(Pens.DimGray, XX1, YY1, XX2, YY1)
+        g.DrawLine(Pens.DimGray, aaa, aaa2, aaa1, aaa2)
+        g.DrawLine(Pens.DimGray, aaa11, aaa3, aaa11, aaa4)
+        g.DrawLine(Pens.DimGray, bbb3, bbb1, bbb3, bbb5)
+        g.DrawLine(Pens.DimGray, bbb, bbb4, bbb2, bbb4)
         Pen1.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
         ' This dotted rule runs 30 px above Button1, from Label5's left edge to 検索Button's right
         ' edge. The next one runs 30 px above the phone box and ends at 地図Button's right edge.
         g.DrawLine(Pen1, Label5.Location.X, Button1.Location.Y - 30, 検索Button.Location.X + 検索Button.Width, Button1.Location.Y - 30)
         g.DrawLine(Pen1, Label5.Location.X, 電話番号TextBox.Location.Y - 30, 地図Button.Location.X + 地図Button.Width, 電話番号TextBox.Location.Y - 30)
 
+        Pen1.Dispose()
+        g.Dispose()
         g = Nothing
     End Sub
 #End Region

@@ -7,18 +7,18 @@ Public Class Set2
     ''' </summary>
     Public Shared Sub Read()
 
-        Dim sr As New StreamReader(Application.StartupPath & "\" & FileName2)
+        Using sr As New StreamReader(Application.StartupPath & "\" & FileName2)
 
-        Dim frm1 As Form1 = Form1
-        frm1.CheckBox6.Checked = CBool(sr.ReadLine())
-        frm1.CheckBox12.Checked = CBool(sr.ReadLine())
-        frm1.CheckBox1.Checked = CBool(sr.ReadLine())
-        frm1.CheckBox11.Checked = CBool(sr.ReadLine())
-        frm1.CheckBox13.Checked = CBool(sr.ReadLine())
-        frm1.CheckBox14.Checked = CBool(sr.ReadLine())
-        frm1.CheckBox16.Checked = CBool(sr.ReadLine())
+            Dim frm1 As Form1 = Form1
+            frm1.CheckBox6.Checked = CBool(sr.ReadLine())
+            frm1.CheckBox12.Checked = CBool(sr.ReadLine())
+            frm1.CheckBox1.Checked = CBool(sr.ReadLine())
+            frm1.CheckBox11.Checked = CBool(sr.ReadLine())
+            frm1.CheckBox13.Checked = CBool(sr.ReadLine())
+            frm1.CheckBox14.Checked = CBool(sr.ReadLine())
+            frm1.CheckBox16.Checked = CBool(sr.ReadLine())
 
-        sr.Close()
+        End Using
 
     End Sub
     ''' <summary>

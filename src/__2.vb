@@ -171,11 +171,13 @@ Public Class 設定2
                 Dim Gb As New LinearGradientBrush(g.VisibleClipBounds, My.Settings.住所録ToolBar上部, My.Settings.住所録ToolBar下部, LinearGradientMode.Vertical)
                 g.FillRectangle(Gb, g.VisibleClipBounds)
                 ' The brush and Graphics are released here, but Bmp is not, because ToolStrip1
-                ' keeps drawing it as its background.
+                ' keeps drawing it as its background. The bitmap it replaces is released.
                 Gb.Dispose()
                 g.Dispose()
+                Dim 前のBmp As Image = .ToolStrip1.BackgroundImage
                 .ToolStrip1.BackgroundImage = Bmp
-
+                If 前のBmp IsNot Nothing Then 前のBmp.Dispose()
+                My.Forms.Form1.ReturnDialog = True
 
             Catch ex As Exception
                 MessageBox.Show("[例外発生]  " & ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -192,6 +194,7 @@ Public Class 設定2
             'テキストの大きさを計測する
             'テキストがTextBoxに収まるか調べる
             Dim size As SizeF = g1.MeasureString(myTextBox.Text, myTextBox.Font)
+            g1.Dispose()
 
             ' The text is measured in the box's new font. If the text is wider than the client
             ' area, the box gets a horizontal bar and is 18 pixels taller than without it. For
@@ -221,6 +224,7 @@ Public Class 設定2
             'テキストの大きさを計測する
             'テキストがTextBoxに収まるか調べる
             Dim size1 As SizeF = g2.MeasureString(myTextBox1.Text, myTextBox1.Font)
+            g2.Dispose()
 
             ' This uses the same rule as 名前TextBox: Font.Height + 23 with the bar and + 5 without
             ' it.
@@ -268,7 +272,6 @@ Public Class 設定2
             ' This writes whatever My.Settings holds at this point. That is either the edited
             ' values or, after an exception, the reloaded ones.
             My.Settings.Save()
-            My.Forms.Form1.ReturnDialog = True
             Me.Close()
         End With
 
@@ -276,11 +279,16 @@ Public Class 設定2
 
     ''' <summary>
     ''' Button2 is the CancelButton, so Esc runs this too. Closing the window from its title bar
-    ''' does not run this handler and does not call Reload.
+    ''' does not run this handler; FormClosing reloads then.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         My.Settings.Reload()
         My.Forms.Form1.ReturnDialog = False
         Me.Close()
+    End Sub
+
+    'OK 以外（キャンセル、タイトルバー）で閉じるときは、保存していない編集を捨てる
+    Private Sub 設定2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult <> DialogResult.OK Then My.Settings.Reload()
     End Sub
 End Class

@@ -46,6 +46,11 @@ Public Class 表面Tests
                      d.Close()
                  End Sub)
         Assert.Equal("差出 人", 名前)
+        '行の足りないオーナー情報は、無い行を空として読む
+        File.WriteAllLines(オーナー, {"差出 人", "会社"})
+        f.TabControl1.SelectedIndex = 0
+        f.TabControl1.SelectedIndex = 1
+        Assert.Equal(New Object() {"会社", "", "", ""}, f.ComboBox4.Items.Cast(Of Object).ToArray())
     End Sub
 
     <Fact>
