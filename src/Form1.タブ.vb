@@ -568,10 +568,10 @@ Partial Public Class Form1
                         .Text = "様"
                     End With
 
-                    If Class1.Exists Then
-                        Class1.Read()
+                    If 宛名印刷レイアウト.Exists Then
+                        宛名印刷レイアウト.Read()
                     Else
-                        Class1.SetDefault()
+                        宛名印刷レイアウト.SetDefault()
                     End If
 
                 Else

@@ -302,19 +302,19 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TabControl1_Deselected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles TabControl1.Deselected
-        If e.TabPageIndex = 1 Then 表面設定保存()
+        If e.TabPageIndex = 1 Then 宛名印刷設定保存()
     End Sub
 
-    Private Sub 表面設定_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Me.TabControl1.SelectedIndex = 1 Then 表面設定保存()
+    Private Sub 宛名印刷設定_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.TabControl1.SelectedIndex = 1 Then 宛名印刷設定保存()
     End Sub
 
-    ' 宛名印刷タブの設定（Set2 と Class1）を書く。ComboBox4 は Case 1 がタブを整えたときだけ埋まるので、
+    ' 宛名印刷タブの設定（Set2 と 宛名印刷レイアウト）を書く。ComboBox4 は Case 1 がタブを整えたときだけ埋まるので、
     ' オーナー情報の登録だけで終わった訪問では、読み込んでいない値を書かない
-    Private Sub 表面設定保存()
+    Private Sub 宛名印刷設定保存()
         If Me.ComboBox4.Items.Count = 0 Then Return
         Set2.Write()
-        Class1.Write()
+        宛名印刷レイアウト.Write()
     End Sub
 #End Region
 

@@ -28,7 +28,7 @@ Public Class 簡易宛名印刷
     Dim AddrTo(2) As String
 
 
-    Private Sub 選択項目表示_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub 簡易宛名印刷_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '印刷機の設定
         With Me.ComboBox1
             'プリンタの用紙サイズをコンボボックスに表示する

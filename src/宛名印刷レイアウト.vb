@@ -1,5 +1,5 @@
 Imports System.IO
-Public Class Class1
+Public Class 宛名印刷レイアウト
     ''' <summary>
     ''' 宛名印刷タブのレイアウト値を 1 行に 1 つずつ読む。行の順は Write と同じ:
     ''' 用紙 (ComboBox6)、改行文字 TextBox1, 2, 3, 4, 8, 9、差出人行 (Label104)、数値() の順の NumericUpDown。
