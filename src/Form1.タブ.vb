@@ -836,7 +836,6 @@ Partial Public Class Form1
                 Me.Label126.Visible = False
                 Me.Label127.Visible = False
                 Me.CheckBox17.Enabled = False
-                Me.CheckBox17.Enabled = False
 
                 ' V_point always runs. V_point2 follows only when RadioButton1 is checked, and
                 ' H_point only when RadioButton2 is checked.

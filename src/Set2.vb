@@ -9,14 +9,13 @@ Public Class Set2
 
         Using sr As New StreamReader(Application.StartupPath & "\" & FileName2)
 
-            Dim frm1 As Form1 = Form1
-            frm1.CheckBox6.Checked = CBool(sr.ReadLine())
-            frm1.CheckBox12.Checked = CBool(sr.ReadLine())
-            frm1.CheckBox1.Checked = CBool(sr.ReadLine())
-            frm1.CheckBox11.Checked = CBool(sr.ReadLine())
-            frm1.CheckBox13.Checked = CBool(sr.ReadLine())
-            frm1.CheckBox14.Checked = CBool(sr.ReadLine())
-            frm1.CheckBox16.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox6.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox12.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox1.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox11.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox13.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox14.Checked = CBool(sr.ReadLine())
+            Form1.CheckBox16.Checked = CBool(sr.ReadLine())
 
         End Using
 
@@ -29,14 +28,13 @@ Public Class Set2
         'StreamWriter オブジェクトを宣言
         Dim sw As New StreamWriter(Application.StartupPath & "\" & FileName2)
 
-        Dim frm1 As Form1 = Form1
-        sw.WriteLine(CStr(frm1.CheckBox6.Checked))
-        sw.WriteLine(CStr(frm1.CheckBox12.Checked))
-        sw.WriteLine(CStr(frm1.CheckBox1.Checked))
-        sw.WriteLine(CStr(frm1.CheckBox11.Checked))
-        sw.WriteLine(CStr(frm1.CheckBox13.Checked))
-        sw.WriteLine(CStr(frm1.CheckBox14.Checked))
-        sw.WriteLine(CStr(frm1.CheckBox16.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox6.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox12.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox1.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox11.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox13.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox14.Checked))
+        sw.WriteLine(CStr(Form1.CheckBox16.Checked))
 
         sw.Close()
 
@@ -51,8 +49,7 @@ Public Class Set2
         Return File.Exists(Application.StartupPath & "\" & FileName2)
     End Function
     Public Shared Sub SetDefault()
-        Dim frm1 As Form1 = Form1
-        With frm1
+        With Form1
             .CheckBox6.Checked = True
             .CheckBox12.Checked = True
             .CheckBox1.Checked = False

@@ -6,8 +6,7 @@ Public Class Setting2
     ''' </summary>
     Public Shared Sub SetDefault()
         ' Form1 here is the default instance, so every call styles that one window.
-        Dim frm1 As Form1 = Form1
-        With frm1
+        With Form1
             .名前TextBox.Font = My.Settings.名前TextBox
             .配偶者TextBox.Font = My.Settings.配偶者TextBox
             .子供1TextBox.Font = My.Settings.子供1TextBox

@@ -5,8 +5,7 @@ Public Class Setting3
     ''' </summary>
     Public Shared Sub SetDefault()
 
-        Dim frm1 As Form1 = Form1
-        With frm1
+        With Form1
             .ContextMenuStrip2.Enabled = True
             .最初ToolStripButton.Enabled = True
             .最後ToolStripButton.Enabled = True

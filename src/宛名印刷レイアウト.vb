@@ -9,8 +9,7 @@ Public Class 宛名印刷レイアウト
 
         Using sr As New StreamReader(Application.StartupPath & "\" & FileName)
 
-            Dim frm1 As Form1 = Form1
-            With frm1
+            With Form1
                 .ComboBox6.Text = sr.ReadLine()
                 .V_point()
                 .TextBox1.Text = sr.ReadLine()
@@ -37,8 +36,7 @@ Public Class 宛名印刷レイアウト
         'StreamWriter オブジェクトを宣言
         Dim sw As New StreamWriter(Application.StartupPath & "\" & FileName)
 
-        Dim frm1 As Form1 = Form1
-        With frm1
+        With Form1
             sw.WriteLine(.ComboBox6.Text)
             sw.WriteLine(.TextBox1.Text)
             sw.WriteLine(.TextBox2.Text)
@@ -68,8 +66,7 @@ Public Class 宛名印刷レイアウト
     ''' はがきの既定のレイアウト（mm）。値は 数値() と同じ順。
     ''' </summary>
     Public Shared Sub SetDefault()
-        Dim frm1 As Form1 = Form1
-        With frm1
+        With Form1
             .ComboBox6.Text = "はがき"
             .V_point()
             .TextBox1.Text = ""
